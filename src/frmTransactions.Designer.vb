@@ -1,0 +1,174 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmTransactions
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmTransactions))
+        Me.fraBody = New System.Windows.Forms.Panel()
+        Me.TransactionGrid = New System.Windows.Forms.DataGridView()
+        Me.fraHeader = New System.Windows.Forms.Panel()
+        Me.imgHeader = New System.Windows.Forms.PictureBox()
+        Me.imgBG = New System.Windows.Forms.PictureBox()
+        Me.TransactionGridSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.fraBody.SuspendLayout()
+        CType(Me.TransactionGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.fraHeader.SuspendLayout()
+        CType(Me.imgHeader, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.imgBG, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TransactionGridSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'fraBody
+        '
+        Me.fraBody.BackColor = System.Drawing.Color.FromArgb(CType(CType(47, Byte), Integer), CType(CType(47, Byte), Integer), CType(CType(47, Byte), Integer))
+        Me.fraBody.BackgroundImage = CType(resources.GetObject("fraBody.BackgroundImage"), System.Drawing.Image)
+        Me.fraBody.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.fraBody.Controls.Add(Me.TransactionGrid)
+        Me.fraBody.Location = New System.Drawing.Point(78, 74)
+        Me.fraBody.Name = "fraBody"
+        Me.fraBody.Size = New System.Drawing.Size(1270, 576)
+        Me.fraBody.TabIndex = 708
+        Me.fraBody.Visible = False
+        '
+        'TransactionGrid
+        '
+        Me.TransactionGrid.AllowUserToAddRows = False
+        Me.TransactionGrid.AllowUserToDeleteRows = False
+        Me.TransactionGrid.AllowUserToResizeColumns = False
+        Me.TransactionGrid.AllowUserToResizeRows = False
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.FromArgb(CType(CType(47, Byte), Integer), CType(CType(47, Byte), Integer), CType(CType(47, Byte), Integer))
+        DataGridViewCellStyle1.Font = New System.Drawing.Font("Open Sans", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle1.ForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle1.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(47, Byte), Integer), CType(CType(47, Byte), Integer), CType(CType(47, Byte), Integer))
+        DataGridViewCellStyle1.SelectionForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.TransactionGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.TransactionGrid.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.AllCells
+        Me.TransactionGrid.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer))
+        Me.TransactionGrid.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.TransactionGrid.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.None
+        Me.TransactionGrid.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle2.BackColor = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer))
+        DataGridViewCellStyle2.Font = New System.Drawing.Font("Open Sans", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle2.ForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle2.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer))
+        DataGridViewCellStyle2.SelectionForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.TransactionGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
+        Me.TransactionGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.TransactionGrid.ColumnHeadersVisible = False
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle3.BackColor = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer))
+        DataGridViewCellStyle3.Font = New System.Drawing.Font("Open Sans", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle3.ForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle3.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer))
+        DataGridViewCellStyle3.SelectionForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.TransactionGrid.DefaultCellStyle = DataGridViewCellStyle3
+        Me.TransactionGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.TransactionGrid.EnableHeadersVisualStyles = False
+        Me.TransactionGrid.GridColor = System.Drawing.Color.FromArgb(CType(CType(89, Byte), Integer), CType(CType(89, Byte), Integer), CType(CType(89, Byte), Integer))
+        Me.TransactionGrid.Location = New System.Drawing.Point(10, 10)
+        Me.TransactionGrid.MultiSelect = False
+        Me.TransactionGrid.Name = "TransactionGrid"
+        Me.TransactionGrid.ReadOnly = True
+        Me.TransactionGrid.RowHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
+        DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle4.BackColor = System.Drawing.SystemColors.Control
+        DataGridViewCellStyle4.Font = New System.Drawing.Font("Arial", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle4.ForeColor = System.Drawing.Color.Black
+        DataGridViewCellStyle4.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
+        DataGridViewCellStyle4.SelectionForeColor = System.Drawing.Color.Black
+        DataGridViewCellStyle4.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.TransactionGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle4
+        Me.TransactionGrid.RowHeadersVisible = False
+        Me.TransactionGrid.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.TransactionGrid.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.TransactionGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.TransactionGrid.Size = New System.Drawing.Size(1250, 556)
+        Me.TransactionGrid.TabIndex = 655
+        '
+        'fraHeader
+        '
+        Me.fraHeader.BackColor = System.Drawing.Color.FromArgb(CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer), CType(CType(51, Byte), Integer))
+        Me.fraHeader.Controls.Add(Me.imgHeader)
+        Me.fraHeader.Location = New System.Drawing.Point(0, 10)
+        Me.fraHeader.Name = "fraHeader"
+        Me.fraHeader.Size = New System.Drawing.Size(1270, 30)
+        Me.fraHeader.TabIndex = 706
+        '
+        'imgHeader
+        '
+        Me.imgHeader.Image = CType(resources.GetObject("imgHeader.Image"), System.Drawing.Image)
+        Me.imgHeader.Location = New System.Drawing.Point(59, 0)
+        Me.imgHeader.Name = "imgHeader"
+        Me.imgHeader.Size = New System.Drawing.Size(1270, 30)
+        Me.imgHeader.TabIndex = 0
+        Me.imgHeader.TabStop = False
+        '
+        'imgBG
+        '
+        Me.imgBG.Image = CType(resources.GetObject("imgBG.Image"), System.Drawing.Image)
+        Me.imgBG.Location = New System.Drawing.Point(13, 65)
+        Me.imgBG.Name = "imgBG"
+        Me.imgBG.Size = New System.Drawing.Size(59, 53)
+        Me.imgBG.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.imgBG.TabIndex = 707
+        Me.imgBG.TabStop = False
+        Me.imgBG.Visible = False
+        '
+        'frmTransactions
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(72, Byte), Integer), CType(CType(72, Byte), Integer), CType(CType(72, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(1317, 730)
+        Me.Controls.Add(Me.fraBody)
+        Me.Controls.Add(Me.fraHeader)
+        Me.Controls.Add(Me.imgBG)
+        Me.DoubleBuffered = True
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Location = New System.Drawing.Point(-1000, -1000)
+        Me.Name = "frmTransactions"
+        Me.fraBody.ResumeLayout(False)
+        CType(Me.TransactionGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.fraHeader.ResumeLayout(False)
+        CType(Me.imgHeader, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.imgBG, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TransactionGridSource, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents fraBody As System.Windows.Forms.Panel
+    Friend WithEvents fraHeader As System.Windows.Forms.Panel
+    Friend WithEvents imgHeader As System.Windows.Forms.PictureBox
+    Friend WithEvents imgBG As System.Windows.Forms.PictureBox
+    Friend WithEvents TransactionGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents TransactionGridSource As System.Windows.Forms.BindingSource
+End Class
