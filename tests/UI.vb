@@ -1,0 +1,59 @@
+Imports System.Collections.Concurrent
+Imports System.Threading
+
+' Runs test code on one thread, as the program runs its forms, and answers the modal message
+' boxes that the code opens.
+Friend Module UI
+    Private ReadOnly Work As New BlockingCollection(Of Action)
+    Private UIThread As Thread
+    Private WithEvents Closer As System.Windows.Forms.Timer
+
+    ' Text of each message box closed since the last ClearMessages.
+    Public ReadOnly Messages As New List(Of String)
+
+    Public Sub Run(ByVal action As Action)
+        If UIThread Is Nothing Then
+            UIThread = New Thread(AddressOf Loop_)
+            UIThread.SetApartmentState(ApartmentState.STA)
+            UIThread.IsBackground = True
+            UIThread.Start()
+        End If
+        Dim failure As Exception = Nothing
+        Dim done As New ManualResetEventSlim()
+        Work.Add(Sub()
+                     Try
+                         action()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         done.Set()
+                     End Try
+                 End Sub)
+        done.Wait()
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    Private Sub Loop_()
+        Closer = New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+        For Each job In Work.GetConsumingEnumerable()
+            job()
+            System.Windows.Forms.Application.DoEvents()
+        Next
+    End Sub
+
+    ' Under Mono a message box is a Form in Application.OpenForms: copy the list, then close it.
+    Private Sub Closer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Closer.Tick
+        Dim open As New List(Of Form)
+        For Each f As Form In System.Windows.Forms.Application.OpenForms
+            open.Add(f)
+        Next
+        For Each f In open
+            If f.GetType().Name = "MessageBoxForm" Then
+                Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Messages.Add(If(field Is Nothing, f.Text, CStr(field.GetValue(f))))
+                f.DialogResult = DialogResult.OK
+                f.Close()
+            End If
+        Next
+    End Sub
+End Module
