@@ -201,10 +201,7 @@ Public Class CNewSeason
                     .Update()
                     .Close()
                 End With
-                ' The recordset and database are released before the next user's file is opened.
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(rGame)
                 dbGame.Close()
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(dbGame)
             End If
         Next i
         'NAME NEW ROOKIES AND ADD TO STOCKLIST
@@ -277,7 +274,6 @@ Public Class CNewSeason
             rDefault.MoveNext()
         End While
         rDefault.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(rDefault)
         'GENERATE RANDOM ROOKIES  PER ROSTER REQ
         If iNR <= 30 Then
             If iNR = 0 Then
@@ -290,15 +286,12 @@ Public Class CNewSeason
             ' recordset empty and reading its field raises an error.
             Dim iFirstName As Integer = rDefault.RecordCount
             rDefault.Close()
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(rDefault)
             rDefault = defaultDB.OpenRecordset("USLastName")
             Dim iLastName As Integer = rDefault.RecordCount
             rDefault.Close()
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(rDefault)
             rDefault = defaultDB.OpenRecordset("Players")
             Dim iPlayers As Integer = rDefault.RecordCount
             rDefault.Close()
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(rDefault)
             For u As Short = iNR To 30
                 Dim oStock As New clsStock
                 With oStock
@@ -306,12 +299,10 @@ Public Class CNewSeason
                     rDefault = defaultDB.OpenRecordset("SELECT FirstName FROM USFirstName WHERE Id = " & iU)
                     .SetFirstName(rDefault.Fields("FirstName").Value)
                     rDefault.Close()
-                    System.Runtime.InteropServices.Marshal.ReleaseComObject(rDefault)
                     iU = Rand(1, iLastName)
                     rDefault = defaultDB.OpenRecordset("SELECT LastName FROM USLastName WHERE Id = " & iU)
                     .SetLastName(rDefault.Fields("LastName").Value)
                     rDefault.Close()
-                    System.Runtime.InteropServices.Marshal.ReleaseComObject(rDefault)
                     iU = Rand(1, iPlayers)
                     ' Stats are copied from a random existing player; the name comes from the
                     ' draws above.
@@ -364,13 +355,11 @@ Public Class CNewSeason
                     .Streak = Rand(-8, 8)
                     .Trading = True
                     rDefault.Close()
-                    System.Runtime.InteropServices.Marshal.ReleaseComObject(rDefault)
                 End With
                 StockList.Add(oStock)
             Next u
         End If
         defaultDB.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(defaultDB)
         For i As Short = inext To StockList.Count
             ' Experience 0 picks out exactly this season's rookies, since every stock that was
             ' trading had its experience raised. New stocks start at SharePrice 0 and get a price

@@ -18,4 +18,14 @@ Public Class clsPlayerList
         'used when removing an element from the flexbag
         Call mcolPlayers.Remove(Index)
     End Sub
+
+    Public Function Item(ByVal Index As Object) As clsPlayer
+        Item = Nothing
+        On Error GoTo INVALID_NAME_OF_KEY
+        ' A position or a key; any lookup error returns Nothing.
+        Item = mcolPlayers.Item(Index)
+        Exit Function
+INVALID_NAME_OF_KEY:
+        Exit Function
+    End Function
 End Class

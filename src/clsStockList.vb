@@ -18,5 +18,13 @@ Public Class clsStockList
         mcolStocks.Remove(Index)
     End Sub
 
-
+    Public Function Item(ByVal Index As Object) As clsStock
+        Item = Nothing
+        On Error GoTo INVALID_NAME_OF_KEY
+        ' A position or a key; any lookup error returns Nothing.
+        Item = mcolStocks.Item(Index)
+        Exit Function
+INVALID_NAME_OF_KEY:
+        Exit Function
+    End Function
 End Class

@@ -15,5 +15,13 @@ Public Class clsTeamList
         mcolTeams.Remove(Index)
     End Sub
 
-
+    Public Function Item(ByVal Index As Object) As clsTeam
+        Item = Nothing
+        On Error GoTo INVALID_NAME_OF_KEY
+        ' A position or a key; any lookup error returns Nothing.
+        Item = mcolTeams.Item(Index)
+        Exit Function
+INVALID_NAME_OF_KEY:
+        Exit Function
+    End Function
 End Class

@@ -108,9 +108,7 @@ Public Class frmBottomL
         QuickChart.ResetAutoValues()
         QuickChart.Series.Add(aline)
         rs.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
         db.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(db)
     End Sub
 
 End Class

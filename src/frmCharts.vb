@@ -353,8 +353,6 @@ Public Class frmCharts
 
             ' Close the resources
             rs.Close()
-            ' Releases the COM wrapper after Close so DAO lets go of the recordset.
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
         Else
             'Stat Table
             rs = db.OpenRecordset("SELECT * FROM Stats WHERE StockID =" & CInt(Me.cmbStock.SelectedValue) & " ORDER BY Year Desc, Quarter Desc")
@@ -472,7 +470,6 @@ Public Class frmCharts
             End If
             ' Close the resources
             rs.Close()
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
         End If
 
         ' Rows come back newest first, so plotting backward puts the oldest quarter on the left.
@@ -484,8 +481,6 @@ Public Class frmCharts
         Me.QuickChart.Series.Add(myNewSeries)
 
         db.Close()
-        ' The database is closed before its COM wrapper is released.
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(db)
 
     End Sub
 

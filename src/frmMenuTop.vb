@@ -924,11 +924,8 @@ Public Class frmMenuTop
         ' db and StockPriceRS are reused below for each player's email file, so they are closed
         ' and released here first.
         StockPriceRS.Close()
-        Runtime.InteropServices.Marshal.ReleaseComObject(StockPriceRS)
         StatsRS.Close()
-        Runtime.InteropServices.Marshal.ReleaseComObject(StatsRS)
         db.Close()
-        Runtime.InteropServices.Marshal.ReleaseComObject(db)
 
         For I = 1 To PlayerList.Count()
             ' sNews is declared inside the loop, so it starts fresh for each PlayerList entry.
@@ -1054,9 +1051,7 @@ Public Class frmMenuTop
                 StockPriceRS.Fields("Type").Value = "dividends"
                 StockPriceRS.Update()
                 StockPriceRS.Close()
-                Runtime.InteropServices.Marshal.ReleaseComObject(StockPriceRS)
                 db.Close()
-                Runtime.InteropServices.Marshal.ReleaseComObject(db)
             End If
             iIncrements = iIncrements + 1
             frmPopup.MoveBar()

@@ -372,9 +372,7 @@ Public Class frmOffice
         ' Each recordset is closed and released before its database, so the DAO objects are
         ' dropped right away.
         EmailTable.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(EmailTable)
         Emaildb.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(Emaildb)
 
         EmailSoundPlay = True
         bCheckingEmail = False
@@ -474,9 +472,7 @@ Public Class frmOffice
 
             EmailTable.Delete()
             EmailTable.Close()
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(EmailTable)
             db.Close()
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(db)
         End If
 
         ' CheckEmail sets this back to 0 when emails remain. It stays -1 when the grid is now
@@ -514,9 +510,7 @@ Public Class frmOffice
         EmailTable.Fields("Read").Value = 1
         EmailTable.Update()
         EmailTable.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(EmailTable)
         db.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(db)
 
         ' Hiding Last on row 0 and Next on the final row is the only bound on intCurrentRow for
         ' butLast_Click and butNext_Click. With a single email, both are hidden.
@@ -695,10 +689,8 @@ Public Class frmOffice
         Loop
 
         table.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(table)
 
         db.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(db)
 
         '-- TURN ON --'
         NewsGrid.Visible = True

@@ -318,12 +318,7 @@ Module modNewsGen
         ' Only Update saves the row; closing without it discards the AddNew.
         RS.Update()
         RS.Close()
-        ' The recordset is closed and released before the database it came from. ReleaseComObject
-        ' drops the runtime's hold on each COM object now instead of waiting for garbage
-        ' collection.
-        Runtime.InteropServices.Marshal.ReleaseComObject(RS)
         DB.Close()
-        Runtime.InteropServices.Marshal.ReleaseComObject(DB)
 
     End Sub
 
