@@ -33,6 +33,30 @@ Friend Module UI
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
+    ' The program's default form instances, as its own code reaches them.
+    Public ReadOnly Property Forms As Global.RENTELIO.My.MyProject.MyForms
+        Get
+            Return Global.RENTELIO.My.MyProject.Forms
+        End Get
+    End Property
+
+    ' Calls a form's event handler as the click on its control does.
+    Public Sub Click(ByVal form As Object, ByVal handler As String)
+        form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance) _
+            .Invoke(form, New Object() {form, EventArgs.Empty})
+    End Sub
+
+    ' Lets the forms' timers run until the condition holds; False when it never did.
+    Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 20) As Boolean
+        Dim limit = Date.Now.AddSeconds(seconds)
+        Do Until condition()
+            If Date.Now > limit Then Return False
+            System.Windows.Forms.Application.DoEvents()
+            Thread.Sleep(20)
+        Loop
+        Return True
+    End Function
+
     Private Sub Loop_()
         Closer = New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
         For Each job In Work.GetConsumingEnumerable()
