@@ -285,7 +285,7 @@ Public Class frmMenuTop
     Private Sub butHelp_Click(sender As Object, e As EventArgs) Handles butHelp.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
         ' A null operation opens the PDF with its default verb.
-        ShellExecute(0&, vbNullString, My.Application.Info.DirectoryPath + "\help\RENTELIOHelp.pdf", vbNullString, vbNullString, 1)
+        ShellExecute(0&, "", My.Application.Info.DirectoryPath + "\help\RENTELIOHelp.pdf", "", "", 1)
     End Sub
 
     Private Sub butCredits_Click(sender As Object, e As EventArgs) Handles butCredits.Click

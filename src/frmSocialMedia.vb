@@ -66,19 +66,19 @@ Public Class frmSocialMedia
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
         ' A null operation runs the default verb, and show command 1 opens the window normally.
-        ShellExecute(0, Nothing, "www.facebook.com/pages/Sample-Games/100000000000001", Nothing, Nothing, 1)
+        ShellExecute(0, "", "www.facebook.com/pages/Sample-Games/100000000000001", "", "", 1)
     End Sub
 
     Private Sub labTwitter1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles labTwitter1.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
-        ShellExecute(0, Nothing, "www.twitter.com/samplegames", Nothing, Nothing, 1)
+        ShellExecute(0, "", "www.twitter.com/samplegames", "", "", 1)
     End Sub
 
     Private Sub labTwitter2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles labTwitter2.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
-        ShellExecute(0, Nothing, "www.twitter.com/samplegamesnews", Nothing, Nothing, 1)
+        ShellExecute(0, "", "www.twitter.com/samplegamesnews", "", "", 1)
     End Sub
 
     Private Sub butCloseFrame_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCloseFrame.Click

@@ -155,10 +155,10 @@ End Sub
         ' BEGIN eSellerateControl 3.64 store code example
         ' Note: this code is not required to implement functionality that opens an eSellerate store
         Dim hWnd As Integer
-        Dim operation As String = Nothing
+        Dim operation As String = ""
         Dim storeUrl As String = "http://store.eSellerate.net/s.aspx?s=STORE-ID-PLACEHOLDER"
-        Dim parameters As String = Nothing
-        Dim directory As String = Nothing
+        Dim parameters As String = ""
+        Dim directory As String = ""
         ' A null operation opens the URL with its default verb, which is the default browser. Show
         ' command 1 is SW_SHOWNORMAL.
         ShellExecute(hWnd, operation, storeUrl, parameters, directory, 1)
