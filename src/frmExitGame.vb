@@ -33,6 +33,8 @@ Public Class frmExitGame
         GameInfo = Nothing
         TransactionList = Nothing
         TeamList = Nothing
+        ' No office is open now, so the next login opens one (frmMenuTop.cmbUser).
+        g_iPopUpState = 0
 
         ' Delete working file if it exists
         If fileExists(My.Application.Info.DirectoryPath & "\saves\working.rentelio") Then

@@ -16,6 +16,10 @@ Public Class frmOffice
     Private Sub frmOffice_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim iIndex As Short
 
+        ' Under Mono, setting MdiParent below runs this Load again from inside itself; that run
+        ' returns here.
+        If bFormLoad Then Exit Sub
+
         'Put Action buttons in array
         bAction = ControlArrayUtils.getControlArrayPanel(Me, fraBody, "butAction", "")
 
@@ -42,7 +46,6 @@ Public Class frmOffice
         EmailGrid.Columns(1).Width = 220
         EmailGrid.Columns(2).Width = 229
         EmailGrid.Columns(3).Width = 60
-        EmailGrid.Columns(4).Width = 0
         EmailGrid.Columns(4).Visible = False
 
         '--PORTFOLIO--'
@@ -70,7 +73,6 @@ Public Class frmOffice
         PortfolioGrid.Columns(5).Width = 70
         PortfolioGrid.Columns(6).Width = 70
         PortfolioGrid.Columns(7).Width = 70
-        PortfolioGrid.Columns(8).Width = 0
         PortfolioGrid.Columns(8).Visible = False
 
         '--NEWS--'
@@ -86,19 +88,17 @@ Public Class frmOffice
 
         'Column size
         NewsGrid.Columns(0).Width = NewsGrid.Width - 20
-        NewsGrid.Columns(1).Width = 0
         NewsGrid.Columns(1).Visible = False
-        NewsGrid.Columns(2).Width = 0
         NewsGrid.Columns(2).Visible = False
 
         'News function
         ShowOffice()
 
+        bFormLoad = True
+
         MdiParent = frmBackground
 
         SizeForm()
-
-        bFormLoad = True
 
     End Sub
 

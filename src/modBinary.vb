@@ -392,9 +392,9 @@ Module modBinary
         ' the file.
         FileCopy(My.Application.Info.DirectoryPath & "\saves\" & GameInfo.GetSaveName & "\career.rentelio", My.Application.Info.DirectoryPath & "\saves\working.rentelio")
 
-        ' Copies the save folder's .coa files into saves\. Files with the same name already there
-        ' are replaced.
-        sExtension = "*.coa"
+        ' Copies the save folder's .pyr files (the managers' email) into saves\, where the game
+        ' reads and writes them. Files with the same name already there are replaced.
+        sExtension = "*.pyr"
         sPath = My.Application.Info.DirectoryPath & "\saves\" & GameInfo.GetSaveName & "\"
         sFileName = Dir(sPath & sExtension)
         Do While sFileName <> ""

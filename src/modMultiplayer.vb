@@ -309,10 +309,10 @@ Module modMultiplayer
                 Using response As Net.FtpWebResponse = ftp.GetResponse
                     'create an stream with which to download the file
                     Using responseStream As IO.Stream = response.GetResponseStream
-                        'Use the FileStream object with FileMode.Append
-                        'to open in append mode to continuously write to the new file.
+                        'Use the FileStream object with FileMode.Create: a league already here
+                        'from an earlier download is replaced, not added to.
 
-                        Using reader As New System.IO.FileStream(sFileNameToSave, IO.FileMode.Append)
+                        Using reader As New System.IO.FileStream(sFileNameToSave, IO.FileMode.Create)
                             'Allocate input buffer and write initial zero count
                             Dim buffer(2047) As Byte
                             Dim dataBytes As Integer = 0
@@ -393,10 +393,10 @@ Module modMultiplayer
                     Using response As Net.FtpWebResponse = ftp2.GetResponse
                         'create an stream with which to download the file
                         Using responseStream As IO.Stream = response.GetResponseStream
-                            'Use the FileStream object with FileMode.Append
-                            'to open in append mode to continuously write to the new file.
+                            'Use the FileStream object with FileMode.Create: a league already here
+                            'from an earlier download is replaced, not added to.
 
-                            Using reader As New System.IO.FileStream(sFileNameToSave, IO.FileMode.Append)
+                            Using reader As New System.IO.FileStream(sFileNameToSave, IO.FileMode.Create)
                                 'Allocate input buffer and write initial zero count
                                 Dim buffer(2047) As Byte
                                 Dim dataBytes As Integer = 0
