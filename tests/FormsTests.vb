@@ -2,16 +2,11 @@
 Public Class FormsTests
 
     ' Runs body on the UI thread in a one-manager league ("tester") of twelve trading stocks, "P A"
-    ' to "P L" in name order, then stops the ticker and the demo as leaving the game does.
+    ' to "P L" in name order. The program's window is opened as its start does and disposed of at
+    ' the end, with the forms inside it, so that the next test starts afresh.
     Private Shared Sub InLeague(ByVal turn As Short, ByVal gameLength As Short, ByVal points As Double, ByVal body As Action)
         UI.Run(Sub()
-                   ' The game's forms are MDI children of the shown background. It opens with the
-                   ' splash, whose licence check is let finish so that it cannot fire mid-test.
-                   If Not UI.Forms.frmBackground.Visible Then
-                       UI.Forms.frmBackground.Show()
-                       Assert.True(UI.WaitFor(Function() UI.Forms.frmSplash.fraLicense.Visible))
-                   End If
-
+                   UI.Forms.frmBackground.Show()
                    StockList = New clsStockList
                    For i = 1 To 12
                        Dim oStock As New clsStock With {.StockID = i, .SharePrice = 10 + i, .LastPrice = 10, .Trading = True}
@@ -31,7 +26,7 @@ Public Class FormsTests
                        UI.Forms.frmMenuBottom.Show()
                        body()
                    Finally
-                       UI.Forms.frmMenuBottom.TickerTimer.Enabled = False
+                       UI.Forms.frmBackground.Dispose()
                        IsDemo = False
                    End Try
                End Sub)
