@@ -1,7 +1,7 @@
 Imports System.Windows.Forms.DataVisualization.Charting
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmBottomL
-    Inherits System.Windows.Forms.Form
+    Inherits frmMdiChild
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

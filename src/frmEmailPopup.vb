@@ -1,11 +1,4 @@
 Public Class frmEmailPopup
-    ' Joins the background before its window exists: under Mono, setting MdiParent on a shown form
-    ' remakes the window, and Close then disposes it without FormClosing.
-    Public Sub New()
-        InitializeComponent()
-        Me.MdiParent = My.Forms.frmBackground
-    End Sub
-
     Private Sub frmEmailPopup_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set menu to top and above background
         Me.MdiParent = My.Forms.frmBackground

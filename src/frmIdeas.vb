@@ -25,9 +25,7 @@ Public Class frmIdeas
         IdeaGrid1.DataSource = IdeaGrid1Source
         IdeaGrid1.Columns(0).Width = 250
         IdeaGrid1.Columns(1).Width = 150
-        IdeaGrid1.Columns(2).Width = 0
         IdeaGrid1.Columns(2).Visible = False
-        IdeaGrid1.Columns(3).Width = 0
         IdeaGrid1.Columns(3).Visible = False
 
         dtIdea2.Columns.Add("Player", Type.GetType("System.String"))
@@ -38,9 +36,7 @@ Public Class frmIdeas
         IdeaGrid2.DataSource = IdeaGrid2Source
         IdeaGrid2.Columns(0).Width = 250
         IdeaGrid2.Columns(1).Width = 150
-        IdeaGrid2.Columns(2).Width = 0
         IdeaGrid2.Columns(2).Visible = False
-        IdeaGrid2.Columns(3).Width = 0
         IdeaGrid2.Columns(3).Visible = False
 
         dtIdea3.Columns.Add("Player", Type.GetType("System.String"))
@@ -51,9 +47,7 @@ Public Class frmIdeas
         IdeaGrid3.DataSource = IdeaGrid3Source
         IdeaGrid3.Columns(0).Width = 250
         IdeaGrid3.Columns(1).Width = 150
-        IdeaGrid3.Columns(2).Width = 0
         IdeaGrid3.Columns(2).Visible = False
-        IdeaGrid3.Columns(3).Width = 0
         IdeaGrid3.Columns(3).Visible = False
 
         cmbMinStar.Items.Clear()

@@ -46,9 +46,6 @@ Public Class frmLoadLeague
         Next y
 
         cmbUsers.Items.Clear()
-        ' Under Mono, setting MdiParent above runs this Load again from inside itself; a new list
-        ' keeps the users from doubling and makes the outer run bind the ComboBox afresh.
-        VDP_Array = New ArrayList
 
         For y = 1 To count
             VDP_Array.Add(New ValueDescriptionPair(tmpPlayerID(y), tmpPlayer(y)))

@@ -42,7 +42,6 @@ Public Class frmOffice
         EmailGrid.Columns(1).Width = 220
         EmailGrid.Columns(2).Width = 229
         EmailGrid.Columns(3).Width = 60
-        EmailGrid.Columns(4).Width = 0
         EmailGrid.Columns(4).Visible = False
 
         '--PORTFOLIO--'
@@ -70,7 +69,6 @@ Public Class frmOffice
         PortfolioGrid.Columns(5).Width = 70
         PortfolioGrid.Columns(6).Width = 70
         PortfolioGrid.Columns(7).Width = 70
-        PortfolioGrid.Columns(8).Width = 0
         PortfolioGrid.Columns(8).Visible = False
 
         '--NEWS--'
@@ -86,9 +84,7 @@ Public Class frmOffice
 
         'Column size
         NewsGrid.Columns(0).Width = NewsGrid.Width - 20
-        NewsGrid.Columns(1).Width = 0
         NewsGrid.Columns(1).Visible = False
-        NewsGrid.Columns(2).Width = 0
         NewsGrid.Columns(2).Visible = False
 
         'News function

@@ -16,7 +16,6 @@ Public Class frmStandings
         StandingsGrid.DataSource = StandingsGridSource
         StandingsGrid.Columns(0).Width = 300
         StandingsGrid.Columns(1).Width = 100
-        StandingsGrid.Columns(2).Width = 0
         StandingsGrid.Columns(2).Visible = False
 
         dtProduction.Columns.Add("Player", GetType(String))
@@ -27,9 +26,7 @@ Public Class frmStandings
         ProductionGrid.DataSource = ProductionGridSource
         ProductionGrid.Columns(0).Width = 300
         ProductionGrid.Columns(1).Width = 100
-        ProductionGrid.Columns(2).Width = 0
         ProductionGrid.Columns(2).Visible = False
-        ProductionGrid.Columns(3).Width = 0
         ProductionGrid.Columns(3).Visible = False
 
         dtStats.Columns.Add("Player", GetType(String))
@@ -40,9 +37,7 @@ Public Class frmStandings
         StatGrid.DataSource = StatGridSource
         StatGrid.Columns(0).Width = 300
         StatGrid.Columns(1).Width = 100
-        StatGrid.Columns(2).Width = 0
         StatGrid.Columns(2).Visible = False
-        StatGrid.Columns(3).Width = 0
         StatGrid.Columns(3).Visible = False
 
         cmbStat.Items.Clear() 'Add stat items

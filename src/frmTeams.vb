@@ -46,9 +46,7 @@ Public Class frmTeams
         ' Columns 14 and 15 (ID, PosID) stay hidden but must keep these positions, because
         ' CellEnter reads ID at index 14 and the sort uses index 15. Indexes follow the order of
         ' the Columns.Add calls above.
-        RosterGrid.Columns(14).Width = 0
         RosterGrid.Columns(14).Visible = False
-        RosterGrid.Columns(15).Width = 0
         RosterGrid.Columns(15).Visible = False
 
         'load team combo

@@ -12,12 +12,14 @@ Friend Module UI
     Public ReadOnly Messages As New List(Of String)
 
     Public Sub Run(ByVal action As Action)
-        If UIThread Is Nothing Then
-            UIThread = New Thread(AddressOf Loop_)
-            UIThread.SetApartmentState(ApartmentState.STA)
-            UIThread.IsBackground = True
-            UIThread.Start()
-        End If
+        SyncLock Work
+            If UIThread Is Nothing Then
+                UIThread = New Thread(AddressOf Loop_)
+                UIThread.SetApartmentState(ApartmentState.STA)
+                UIThread.IsBackground = True
+                UIThread.Start()
+            End If
+        End SyncLock
         Dim failure As Exception = Nothing
         Dim done As New ManualResetEventSlim()
         Work.Add(Sub()
@@ -26,6 +28,10 @@ Friend Module UI
                      Catch ex As Exception
                          failure = ex
                      Finally
+                         ' Each test starts from a closed program: the window and all its forms go.
+                         For Each f As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form).ToList()
+                             If f.Name = "frmBackground" Then f.Dispose()
+                         Next
                          done.Set()
                      End Try
                  End Sub)
