@@ -427,7 +427,7 @@ Public Class CNewSeason
                 Dim dblHighPrice As Double = 0
                 If TeamList.Item(iTeam(i)).GetPlayers(j) = 0 Then
                     For k As Integer = 1 To StockList.Count
-                        If StockList.Item(k).Position = 1 And StockList.Item(k).TeamID = 0 Then
+                        If StockList.Item(k).Position = 1 And StockList.Item(k).TeamID = 0 And StockList.Item(k).Trading Then
                             Dim dblPrice As Double = GetRetireValue(StockList.Item(k).StockID, 1)
                             ' Starting from 0 with a strict comparison, free agents valued 0 or
                             ' less are never signed, ties go to the lowest list position, and the
@@ -469,7 +469,7 @@ Public Class CNewSeason
                 Dim dblHighPrice As Double = 0
                 If TeamList.Item(iTeam(i)).GetPlayers(j) = 0 Then
                     For k As Integer = 1 To StockList.Count
-                        If StockList.Item(k).Position = 2 And StockList.Item(k).TeamID = 0 Then
+                        If StockList.Item(k).Position = 2 And StockList.Item(k).TeamID = 0 And StockList.Item(k).Trading Then
                             Dim dblPrice As Double = GetRetireValue(StockList.Item(k).StockID, 1)
                             If dblPrice > dblHighPrice Then
                                 dblHighPrice = dblPrice
@@ -507,7 +507,7 @@ Public Class CNewSeason
                 Dim dblHighPrice As Double = 0
                 If TeamList.Item(iTeam(i)).GetPlayers(j) = 0 Then
                     For k As Integer = 1 To StockList.Count
-                        If StockList.Item(k).Position = 3 And StockList.Item(k).TeamID = 0 Then
+                        If StockList.Item(k).Position = 3 And StockList.Item(k).TeamID = 0 And StockList.Item(k).Trading Then
                             Dim dblPrice As Double = GetRetireValue(StockList.Item(k).StockID, 1)
                             If dblPrice > dblHighPrice Then
                                 dblHighPrice = dblPrice
