@@ -2,8 +2,6 @@ Public Class frmBottomR
     Private dtTransactions As New DataTable
     Private Sub frmBottomR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The column must exist before binding; Columns(0) is only there once the grid is bound.
-        ' A new table each time: under Mono, setting MdiParent below runs this Load again.
-        dtTransactions = New DataTable
         dtTransactions.Columns.Add("Transaction", GetType(String))
         TransactionGridSource.DataSource = dtTransactions
         TransactionGrid.DataSource = TransactionGridSource

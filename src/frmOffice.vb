@@ -16,10 +16,6 @@ Public Class frmOffice
     Private Sub frmOffice_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim iIndex As Short
 
-        ' Under Mono, setting MdiParent below runs this Load again from inside itself; that run
-        ' returns here.
-        If bFormLoad Then Exit Sub
-
         'Put Action buttons in array
         bAction = ControlArrayUtils.getControlArrayPanel(Me, fraBody, "butAction", "")
 
@@ -94,11 +90,11 @@ Public Class frmOffice
         'News function
         ShowOffice()
 
-        bFormLoad = True
-
         MdiParent = frmBackground
 
         SizeForm()
+
+        bFormLoad = True
 
     End Sub
 

@@ -699,9 +699,7 @@ Public Class frmTradeWindow
         Next
 
         ''NOW NUMBER
-        ' A new list, not a cleared one: under Mono, Load runs again when it sets MdiParent, and
-        ' the ComboBox shows nothing when bound again to the list it had.
-        Stock_Array = New ArrayList
+        Stock_Array.Clear()
         ' Items cannot be cleared while the box is bound, so the data source is dropped first.
         Me.cmbStock.DataSource = Nothing
         Me.cmbStock.Items.Clear()

@@ -36,39 +36,18 @@ Public Class MultiplayerTests
         If Directory.Exists(Root) Then Directory.Delete(Root, True)
     End Sub
 
-    ' From the program's start through Demo to a new multiplayer league (the licence stand-in
-    ' refuses every serial, so the test lifts the demo itself).
+    ' A new multiplayer league MELBERO, the name the shared download expects; the program starts
+    ' with no office open (an earlier test may have left one).
     Private Sub NewLeague()
         If Directory.Exists(Path.Combine(Saves, "MELBERO")) Then Directory.Delete(Path.Combine(Saves, "MELBERO"), True)
-        UI.Forms.frmBackground.Show()
-        Assert.True(UI.WaitFor(Function() UI.Forms.frmSplash.fraLicense.Visible))
-        UI.Click(UI.Forms.frmSplash, "butDemo_Click")
-        IsDemo = False
-        ' As a program starts, with no office open (an earlier test may have left one open).
         g_iPopUpState = 0
-        UI.Click(UI.Forms.frmMainMenu, "butC2_Click")
-        Dim frm = UI.Forms.frmCreate
-        frm.txtLeague.Text = "MELBERO"
-        frm.chkMultiplayer.Checked = True
-        frm.txtGMPassword.Text = "gm"
-        frm.txtUserName1.Text = "ann"
-        frm.txtPassword1.Text = "pa"
-        frm.txtUserName2.Text = "bob"
-        frm.txtPassword2.Text = "pb"
-        UI.Click(frm, "butCreate_Click")
+        Game.NewLeague("MELBERO", True)
     End Sub
 
     ' The main menu's Load of saves\MELBERO.rentelio, past its file dialog.
     Private Sub LoadLeague()
         CleanStructure()
         LoadGameBinary(Path.Combine(Saves, "MELBERO.rentelio"))
-    End Sub
-
-    Private Sub Login(ByVal sUser As String, ByVal sPassword As String)
-        UI.Forms.frmLoadLeague.Show()
-        UI.Forms.frmLoadLeague.cmbUsers.SelectedIndex = UI.Forms.frmLoadLeague.cmbUsers.FindStringExact(sUser)
-        UI.Forms.frmLoadLeague.txtPassword.Text = sPassword
-        UI.Click(UI.Forms.frmLoadLeague, "butContinue_Click")
     End Sub
 
     ' The manager in office leaves to the main menu; the Game Master loads the league and logs in.
@@ -78,7 +57,8 @@ Public Class MultiplayerTests
             UI.Click(UI.Forms.frmExitGame, "butContinue_Click")
         End If
         LoadLeague()
-        Login("***Game Master***", "gm")
+        UI.Forms.frmLoadLeague.Show()
+        Game.LogIn(0, "gm")
     End Sub
 
     ' The first player stock that is on a team.
@@ -99,7 +79,7 @@ Public Class MultiplayerTests
                    File.Copy(Path.Combine(Saves, "MELBERO.rentelio"), sTurn1, True)
 
                    ' ann orders 100 shares and uploads her orders.
-                   Login("ann", "pa")
+                   Game.LogIn(1, "pa")
                    Dim s As Short = TeamPlayer()
                    Dim lLeft As Integer = StockList.Item(s).SharesOutstanding
                    UI.Forms.frmTradeWindow.FindID(s)
