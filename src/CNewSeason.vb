@@ -211,66 +211,8 @@ Public Class CNewSeason
         ' This year's real rookies, ordered by PlayerID so their StockIDs follow a fixed order.
         Dim rDefault As Recordset = defaultDB.OpenRecordset("SELECT * FROM Players WHERE RookieYr = " & GameInfo.Year & " ORDER BY PlayerID")
         While Not rDefault.EOF
-            Dim oStock As New clsStock
-            With oStock
-                'PERCENT IMPROVEMENT
-                Dim iImp As Short
-                Dim dblPerImp As Double
-                ' A first draw of 80 or less keeps full stats and sets DevPath 1 to 5 from a
-                ' second draw (cut at 5, 25, 85, 95); otherwise DevPath is 0 and stats are scaled
-                ' to 65 to 85 percent. Example: at 70, 15 points become 10.5.
-                iImp = Rand(1, 100)
-                If iImp <= 80 Then
-                    iImp = Rand(1, 100)
-                    If iImp <= 5 Then
-                        .DevPath = 1
-                    ElseIf iImp <= 25 Then
-                        .DevPath = 2
-                    ElseIf iImp <= 85 Then
-                        .DevPath = 3
-                    ElseIf iImp <= 95 Then
-                        .DevPath = 4
-                    Else
-                        .DevPath = 5
-                    End If
-                    dblPerImp = 100
-                Else
-                    .DevPath = 0
-                    dblPerImp = Rand(65, 85)
-                End If
-                .ContractYrs = 0
-                .SportID = 1
-                .Experience = 0
-                .LastPrice = 0
-                .TeamID = 0
-                .Position = rDefault.Fields("Position").Value
-                .SetAST(rDefault.Fields("AST").Value * (dblPerImp / 100), 1)
-                .SetBLK(rDefault.Fields("BLK").Value * (dblPerImp / 100), 1)
-                .SetFG3A(rDefault.Fields("3PA").Value * (dblPerImp / 100), 1)
-                .SetFG3M(rDefault.Fields("3P").Value * (dblPerImp / 100), 1)
-                .SetFG2A(rDefault.Fields("2PA").Value * (dblPerImp / 100), 1)
-                .SetFG2M(rDefault.Fields("2P").Value * (dblPerImp / 100), 1)
-                .SetFirstName(rDefault.Fields("FirstName").Value)
-                .SetFTA(rDefault.Fields("FTA").Value * (dblPerImp / 100), 1)
-                .SetFTM(rDefault.Fields("FT").Value * (dblPerImp / 100), 1)
-                .SetLastName(rDefault.Fields("LastName").Value)
-                ' Real rookies keep full minutes even when their other stats are scaled; random
-                ' rookies have minutes scaled too.
-                .SetMIN(rDefault.Fields("MP").Value * (1.0), 1)
-                .SetPhoto(LCase(rDefault.Fields("FirstName").Value) & "_" & LCase(rDefault.Fields("LastName").Value) & ".jpg")
-                .SetREB(rDefault.Fields("TRB").Value * (dblPerImp / 100), 1)
-                .SetSTL(rDefault.Fields("STL").Value * (dblPerImp / 100), 1)
-                .SetTOV(rDefault.Fields("TOV").Value * (dblPerImp / 100), 1)
-                .SetPTS(rDefault.Fields("PTS").Value * (dblPerImp / 100), 1)
-                .SharePrice = 0
-                .SharesOutstanding = 10000
-                ' Assigned before Add so StockID stays equal to the stock's list position.
-                .StockID = StockList.Count + 1
-                .Streak = Rand(-8, 8)
-                .Trading = True
-                iNR += 1
-            End With
-            StockList.Add(oStock)
+            StockList.Add(NewPlayerStock(rDefault))
+            iNR += 1
             rDefault.MoveNext()
         End While
         rDefault.Close()
@@ -524,4 +466,71 @@ Public Class CNewSeason
             Next i
         Next j
     End Sub
+
+    ''' <summary>
+    ''' A stock for a player of default.dat, made as a rookie joins the league. frmCreate makes a
+    ''' new league's players the same way.
+    ''' </summary>
+    Friend Shared Function NewPlayerStock(ByVal rDefault As Recordset) As clsStock
+        Dim oStock As New clsStock
+        With oStock
+            'PERCENT IMPROVEMENT
+            Dim iImp As Short
+            Dim dblPerImp As Double
+            ' A first draw of 80 or less keeps full stats and sets DevPath 1 to 5 from a
+            ' second draw (cut at 5, 25, 85, 95); otherwise DevPath is 0 and stats are scaled
+            ' to 65 to 85 percent. Example: at 70, 15 points become 10.5.
+            iImp = Rand(1, 100)
+            If iImp <= 80 Then
+                iImp = Rand(1, 100)
+                If iImp <= 5 Then
+                    .DevPath = 1
+                ElseIf iImp <= 25 Then
+                    .DevPath = 2
+                ElseIf iImp <= 85 Then
+                    .DevPath = 3
+                ElseIf iImp <= 95 Then
+                    .DevPath = 4
+                Else
+                    .DevPath = 5
+                End If
+                dblPerImp = 100
+            Else
+                .DevPath = 0
+                dblPerImp = Rand(65, 85)
+            End If
+            .ContractYrs = 0
+            .SportID = 1
+            .Experience = 0
+            .LastPrice = 0
+            .TeamID = 0
+            .Position = rDefault.Fields("Position").Value
+            .SetAST(rDefault.Fields("AST").Value * (dblPerImp / 100), 1)
+            .SetBLK(rDefault.Fields("BLK").Value * (dblPerImp / 100), 1)
+            .SetFG3A(rDefault.Fields("3PA").Value * (dblPerImp / 100), 1)
+            .SetFG3M(rDefault.Fields("3P").Value * (dblPerImp / 100), 1)
+            .SetFG2A(rDefault.Fields("2PA").Value * (dblPerImp / 100), 1)
+            .SetFG2M(rDefault.Fields("2P").Value * (dblPerImp / 100), 1)
+            .SetFirstName(rDefault.Fields("FirstName").Value)
+            .SetFTA(rDefault.Fields("FTA").Value * (dblPerImp / 100), 1)
+            .SetFTM(rDefault.Fields("FT").Value * (dblPerImp / 100), 1)
+            .SetLastName(rDefault.Fields("LastName").Value)
+            ' Real rookies keep full minutes even when their other stats are scaled; random
+            ' rookies have minutes scaled too.
+            .SetMIN(rDefault.Fields("MP").Value * (1.0), 1)
+            .SetPhoto(LCase(rDefault.Fields("FirstName").Value) & "_" & LCase(rDefault.Fields("LastName").Value) & ".jpg")
+            .SetREB(rDefault.Fields("TRB").Value * (dblPerImp / 100), 1)
+            .SetSTL(rDefault.Fields("STL").Value * (dblPerImp / 100), 1)
+            .SetTOV(rDefault.Fields("TOV").Value * (dblPerImp / 100), 1)
+            .SetPTS(rDefault.Fields("PTS").Value * (dblPerImp / 100), 1)
+            .SharePrice = 0
+            .SharesOutstanding = 10000
+            ' Assigned before Add so StockID stays equal to the stock's list position.
+            .StockID = StockList.Count + 1
+            .Streak = Rand(-8, 8)
+            .Trading = True
+        End With
+        Return oStock
+    End Function
+
 End Class

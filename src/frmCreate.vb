@@ -210,65 +210,15 @@ Public Class frmCreate
     End Sub
 
     ''' <summary>
-    ''' Adds a stock for every player in default.dat who has started by the first season, built as
-    ''' CNewSeason builds its rookies; this year's rookies get CNewSeason's scaling too.
+    ''' Adds a stock for every player in default.dat who has started by the first season, made as
+    ''' CNewSeason makes its rookies.
     ''' </summary>
     Private Sub AddPlayerStocks()
         Dim defaultDB As DAO.Database = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\default.dat", True, True)
         Dim rDefault As DAO.Recordset = defaultDB.OpenRecordset("SELECT * FROM Players WHERE RookieYr <= " & GameInfo.Year & " ORDER BY PlayerID")
         While Not rDefault.EOF
-            Dim oStock As New clsStock
-            With oStock
-                Dim iImp As Short
-                Dim dblPerImp As Double
-                iImp = Rand(1, 100)
-                If iImp <= 80 Then
-                    iImp = Rand(1, 100)
-                    If iImp <= 5 Then
-                        .DevPath = 1
-                    ElseIf iImp <= 25 Then
-                        .DevPath = 2
-                    ElseIf iImp <= 85 Then
-                        .DevPath = 3
-                    ElseIf iImp <= 95 Then
-                        .DevPath = 4
-                    Else
-                        .DevPath = 5
-                    End If
-                    dblPerImp = 100
-                Else
-                    .DevPath = 0
-                    dblPerImp = Rand(65, 85)
-                End If
-                .Experience = GameInfo.Year - rDefault.Fields("RookieYr").Value
-                If .Experience > 0 Then dblPerImp = 100
-                .ContractYrs = 0
-                .SportID = 1
-                .LastPrice = 0
-                .TeamID = 0
-                .Position = rDefault.Fields("Position").Value
-                .SetAST(rDefault.Fields("AST").Value * (dblPerImp / 100), 1)
-                .SetBLK(rDefault.Fields("BLK").Value * (dblPerImp / 100), 1)
-                .SetFG3A(rDefault.Fields("3PA").Value * (dblPerImp / 100), 1)
-                .SetFG3M(rDefault.Fields("3P").Value * (dblPerImp / 100), 1)
-                .SetFG2A(rDefault.Fields("2PA").Value * (dblPerImp / 100), 1)
-                .SetFG2M(rDefault.Fields("2P").Value * (dblPerImp / 100), 1)
-                .SetFirstName(rDefault.Fields("FirstName").Value)
-                .SetFTA(rDefault.Fields("FTA").Value * (dblPerImp / 100), 1)
-                .SetFTM(rDefault.Fields("FT").Value * (dblPerImp / 100), 1)
-                .SetLastName(rDefault.Fields("LastName").Value)
-                .SetMIN(rDefault.Fields("MP").Value * (1.0), 1)
-                .SetPhoto(LCase(rDefault.Fields("FirstName").Value) & "_" & LCase(rDefault.Fields("LastName").Value) & ".jpg")
-                .SetREB(rDefault.Fields("TRB").Value * (dblPerImp / 100), 1)
-                .SetSTL(rDefault.Fields("STL").Value * (dblPerImp / 100), 1)
-                .SetTOV(rDefault.Fields("TOV").Value * (dblPerImp / 100), 1)
-                .SetPTS(rDefault.Fields("PTS").Value * (dblPerImp / 100), 1)
-                .SharePrice = 0
-                .SharesOutstanding = 10000
-                .StockID = StockList.Count + 1
-                .Streak = Rand(-8, 8)
-                .Trading = True
-            End With
+            Dim oStock As clsStock = CNewSeason.NewPlayerStock(rDefault)
+            oStock.Experience = GameInfo.Year - rDefault.Fields("RookieYr").Value
             StockList.Add(oStock)
             rDefault.MoveNext()
         End While
