@@ -98,7 +98,7 @@ Public Class MultiplayerTests
                    Assert.Equal(CInt(s), PlayerList.Item(1).GetMPStockID(1))
                    Assert.Equal(100, PlayerList.Item(1).GetMPStockAmount(1))
                    UI.Click(UI.Forms.frmMenuTop, "butAdvance_Click")
-                   Assert.Equal(2, GameInfo.Turn)
+                   Assert.Equal(2S, GameInfo.Turn)
                    Assert.Equal(CInt(s), PlayerList.Item(1).GetStocksHeld(1))
                    Assert.Equal(100, PlayerList.Item(1).GetStockAmount(1))
                    Assert.Equal(lLeft - 100, StockList.Item(s).SharesOutstanding)
@@ -115,11 +115,12 @@ Public Class MultiplayerTests
                    ' ann's machine, started afresh, still holds turn 1: the main menu's Download
                    ' brings turn 2.
                    UI.Forms.frmBackground.Dispose()
-                   File.Copy(sTurn1, Path.Combine(Saves, "MELBERO.rentelio"), True)
+                   File.Delete(Path.Combine(Saves, "MELBERO.rentelio"))
+                   File.Move(sTurn1, Path.Combine(Saves, "MELBERO.rentelio"))
                    UI.Forms.frmBackground.Show()
                    UI.Click(UI.Forms.frmMainMenu, "butU2_Click")
                    LoadLeague()
-                   Assert.Equal(2, GameInfo.Turn)
+                   Assert.Equal(2S, GameInfo.Turn)
                    Assert.Equal(100, PlayerList.Item(1).GetStockAmount(1))
                End Sub)
     End Sub
