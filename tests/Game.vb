@@ -3,7 +3,9 @@
 Friend Module Game
     ' Managers: ann (password "pa"), and in multiplayer also bob ("pb"); the Game Master's is "gm".
     Public Sub NewLeague(ByVal name As String, Optional ByVal multiplayer As Boolean = False)
+        ' As the program starts: full version, no office open yet.
         IsDemo = False
+        g_iPopUpState = 0
         UI.Forms.frmBackground.Show()
         Dim frm = UI.Forms.frmCreate
         frm.Show()

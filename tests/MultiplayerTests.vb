@@ -36,11 +36,9 @@ Public Class MultiplayerTests
         If Directory.Exists(Root) Then Directory.Delete(Root, True)
     End Sub
 
-    ' A new multiplayer league MELBERO, the name the shared download expects; the program starts
-    ' with no office open (an earlier test may have left one).
+    ' A new multiplayer league MELBERO, the name the shared download expects.
     Private Sub NewLeague()
         If Directory.Exists(Path.Combine(Saves, "MELBERO")) Then Directory.Delete(Path.Combine(Saves, "MELBERO"), True)
-        g_iPopUpState = 0
         Game.NewLeague("MELBERO", True)
     End Sub
 
