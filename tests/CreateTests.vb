@@ -1,8 +1,7 @@
 ' Job 3: a new game through frmCreate, up to the login.
 
 ' The tests share one UI thread and the program's global state (forms, IsDemo, message boxes), so
-' test classes must not run side by side. Each test here opens the program's window as its start does
-' and disposes of it at the end, so that the next test starts afresh.
+' test classes must not run side by side.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class CreateTests
@@ -76,7 +75,6 @@ Public Class CreateTests
                    Assert.True(File.Exists(Path.Combine(Saves, "ann.pyr")))
                    Assert.True(File.Exists(Path.Combine(Saves, "Test League", "bob.pyr")))
                    Assert.Equal(3, UI.Forms.frmLoadLeague.cmbUsers.DataSource.Count)
-                   UI.Forms.frmBackground.Dispose()
                End Sub)
     End Sub
 
@@ -104,7 +102,6 @@ Public Class CreateTests
                    IsDemo = False
                    Assert.Contains("You cannot participate in the multiplayer version with the demo", UI.Messages)
                    Assert.False(File.Exists(Path.Combine(Saves, "Demo League.rentelio")))
-                   UI.Forms.frmBackground.Dispose()
                End Sub)
     End Sub
 End Class

@@ -26,7 +26,6 @@ Public Class FormsTests
                        UI.Forms.frmMenuBottom.Show()
                        body()
                    Finally
-                       UI.Forms.frmBackground.Dispose()
                        IsDemo = False
                    End Try
                End Sub)

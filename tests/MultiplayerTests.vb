@@ -31,7 +31,6 @@ Public Class MultiplayerTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        UI.Run(Sub() UI.Forms.frmBackground.Dispose())
         If Server IsNot Nothing Then Server.Kill() : Server.WaitForExit()
         If Directory.Exists(Root) Then Directory.Delete(Root, True)
     End Sub
