@@ -1,9 +1,5 @@
 ' Job 3: a new game through frmCreate, up to the login.
 
-' The tests share one UI thread and the program's global state (forms, IsDemo, message boxes), so
-' test classes must not run side by side.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 Public Class CreateTests
     Private Shared ReadOnly Saves As String = Path.Combine(Path.GetDirectoryName(GetType(RENTELIO.frmCreate).Assembly.Location), "saves")
 

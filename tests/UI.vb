@@ -1,6 +1,10 @@
 Imports System.Collections.Concurrent
 Imports System.Threading
 
+' The tests share one UI thread and the program's global state (forms, IsDemo, message boxes), so
+' test classes must not run side by side.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Runs test code on one thread, as the program runs its forms, and answers the modal message
 ' boxes that the code opens.
 Friend Module UI
@@ -8,7 +12,7 @@ Friend Module UI
     Private UIThread As Thread
     Private WithEvents Closer As System.Windows.Forms.Timer
 
-    ' Text of each message box closed since the last ClearMessages.
+    ' Text of each message box closed since the last Messages.Clear().
     Public ReadOnly Messages As New List(Of String)
 
     Public Sub Run(ByVal action As Action)
