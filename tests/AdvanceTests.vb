@@ -1,6 +1,5 @@
 ' Jobs 8 and 9: advancing a turn, the new season, and the screens that show the league's figures.
 Public Class AdvanceTests
-    Private Shared ReadOnly Saves As String = Path.Combine(Path.GetDirectoryName(GetType(RENTELIO.frmCreate).Assembly.Location), "saves")
 
     Private Shared Function Count(ByVal file As String, ByVal sql As String) As Integer
         Dim db = DAODBEngine_definst.OpenDatabase(Path.Combine(Saves, file), True, True)

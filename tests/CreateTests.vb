@@ -1,7 +1,6 @@
 ' Job 3: a new game through frmCreate, up to the login.
 
 Public Class CreateTests
-    Private Shared ReadOnly Saves As String = Path.Combine(Path.GetDirectoryName(GetType(RENTELIO.frmCreate).Assembly.Location), "saves")
 
     <Fact>
     Public Sub CreateBuildsTheLeagueAndOpensTheLogin()

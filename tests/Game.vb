@@ -1,6 +1,9 @@
 ' Makes a league through the program's own New game screen, and logs a manager in, as a player
 ' does from the main menu.
 Friend Module Game
+    ' The program's saves folder, beside the program in the test output.
+    Public ReadOnly Saves As String = Path.Combine(Path.GetDirectoryName(GetType(RENTELIO.frmCreate).Assembly.Location), "saves")
+
     ' Managers: ann (password "pa"), and in multiplayer also bob ("pb"); the Game Master's is "gm".
     Public Sub NewLeague(ByVal name As String, Optional ByVal multiplayer As Boolean = False)
         ' As the program starts: full version, no office open yet.

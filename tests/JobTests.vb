@@ -1,6 +1,5 @@
 ' Jobs 4 to 7, 10 (sound) and 11: load and log in, the office, email, trade, save and exit, sound.
 Public Class JobTests
-    Private Shared ReadOnly Saves As String = Path.Combine(Path.GetDirectoryName(GetType(RENTELIO.frmCreate).Assembly.Location), "saves")
 
     ' Answers the next file dialog with the file, as a player types its name and clicks OK.
     Private Shared Sub AnswerFileDialog(ByVal file As String)

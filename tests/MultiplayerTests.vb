@@ -7,7 +7,6 @@ Imports System.Net.Sockets
 Public Class MultiplayerTests
     Implements IDisposable
 
-    Private Shared ReadOnly Saves As String = Path.Combine(Path.GetDirectoryName(GetType(RENTELIO.frmCreate).Assembly.Location), "saves")
     Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "ftproot-" & Guid.NewGuid().ToString("N"))
     Private Server As Process
 
