@@ -2,8 +2,7 @@
 Public Class FormsTests
 
     ' Runs body on the UI thread in a one-manager league ("tester") of twelve trading stocks, "P A"
-    ' to "P L" in name order. The program's window is opened as its start does and disposed of at
-    ' the end, with the forms inside it, so that the next test starts afresh.
+    ' to "P L" in name order. The program's window is opened as its start does; UI.Run closes it.
     Private Shared Sub InLeague(ByVal turn As Short, ByVal gameLength As Short, ByVal points As Double, ByVal body As Action)
         UI.Run(Sub()
                    UI.Forms.frmBackground.Show()
