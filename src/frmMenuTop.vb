@@ -1257,7 +1257,7 @@ Public Class frmMenuTop
                                     With oTransaction
                                         sReport = "Sold " & lStockQuantity & " shares of " & StockList.Item(iStockID).GetFirstName & " " & StockList.Item(iStockID).GetLastName & " at $" & Format(StockList.Item(iStockID).SharePrice, "0.00") & " per share. (QUARTER " & CType(GameInfo.Quarter, Integer) & " YEAR " & CType(GameInfo.Year, Integer) & ")"
                                         .SetAction(sReport)
-                                        .PlayerID = UserLoaded
+                                        .PlayerID = I
                                         .StockID = CType(iStockID, Short)
                                         .Turn = GameInfo.Turn
                                         .Year = GameInfo.Year
@@ -1350,7 +1350,7 @@ Public Class frmMenuTop
                                         With oTransaction
                                             sReport = "Purchased " & lStockQuantity & " shares of " & StockList.Item(iStockID).GetFirstName & " " & StockList.Item(iStockID).GetLastName & " at $" & Format(StockList.Item(iStockID).SharePrice, "0.00") & " per share. (QUARTER " & CType(GameInfo.Quarter, Integer) & " YEAR " & CType(GameInfo.Year, Integer) & ")"
                                             .SetAction(sReport)
-                                            .PlayerID = UserLoaded
+                                            .PlayerID = I
                                             .StockID = CType(iStockID, Short)
                                             .Turn = GameInfo.Turn
                                             .Year = GameInfo.Year

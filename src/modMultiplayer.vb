@@ -142,6 +142,8 @@ Module modMultiplayer
         Dim sFtpPassword As String
 
         sFileNameToSave = My.Application.Info.DirectoryPath + "\Multiplayer\" + GameInfo.GetSaveName + "\" + sFile
+        ' The Game Master's computer may hold no orders folder yet: only CreateMPBinary makes one.
+        IO.Directory.CreateDirectory(My.Application.Info.DirectoryPath + "\Multiplayer\" + GameInfo.GetSaveName)
         sFileNameToGet = sFile
 
         sFtpServerIP = "ftp://gamefiles.example/"

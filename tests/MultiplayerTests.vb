@@ -86,8 +86,9 @@ Public Class MultiplayerTests
                    Assert.Contains("Your file has been successfully uploaded!", UI.Messages)
                    Assert.True(File.Exists(Path.Combine(Root, "ann.smx")))
 
-                   ' The Game Master, on the league as saved (his own copy), reads her orders in
-                   ' his office and advances.
+                   ' The Game Master, on his own computer (no orders folder) and the league as
+                   ' saved, reads her orders in his office and advances.
+                   Directory.Delete(Path.Combine(Path.GetDirectoryName(Saves), "Multiplayer"), True)
                    GameMaster()
                    Assert.True(UI.Forms.frmCommishOffice.Visible)
                    UI.Click(UI.Forms.frmCommishOffice, "butDownload_Click")
@@ -138,6 +139,10 @@ Public Class MultiplayerTests
                    Assert.Equal(396, PlayerList.Item(1).GetStockAmount(1))
                    Assert.Equal(198, PlayerList.Item(2).GetStockAmount(1))
                    Assert.Equal(6, StockList.Item(s).SharesOutstanding)
+                   ' Each purchase is filed under its manager, not the Game Master who advanced.
+                   Dim iBuyers = From t In Enumerable.Range(1, TransactionList.Count).Select(Function(i) TransactionList.Item(i))
+                                 Where t.GetAction.StartsWith("Purchased") Select t.PlayerID
+                   Assert.Equal({1S, 2S}, iBuyers.ToArray())
                End Sub)
     End Sub
 End Class
