@@ -104,9 +104,14 @@ Public Class AdvanceTests
                    Assert.StartsWith("Purchased 100 shares of " & sName, CStr(UI.Forms.frmBottomR.TransactionGrid.Item(0, 0).Value))
                    UI.Click(top, "butTransactions_Click")
                    Assert.StartsWith("Purchased 100 shares of " & sName, CStr(UI.Forms.frmTransactions.TransactionGrid.Item(0, 0).Value))
+                   ' The grid keeps the one wide column that the Load sets.
+                   Assert.Equal(1250, UI.Forms.frmTransactions.TransactionGrid.Columns(0).Width)
 
                    UI.Click(top, "butStandings_Click")
                    Assert.Equal("ann", UI.Forms.frmStandings.StandingsGrid.Item(0, 0).Value)
+                   ' The side panels stand in front of the screen just opened.
+                   Dim mdi = UI.Forms.frmStandings.Parent
+                   Assert.True(UI.WaitFor(Function() mdi.Controls.GetChildIndex(UI.Forms.frmTradeWindow) < mdi.Controls.GetChildIndex(UI.Forms.frmStandings)))
                    UI.Click(top, "butReports_Click")
                    Dim oBest = StockList.Item(GameInfo.GetReports(1, 1))
                    Assert.Equal(oBest.GetFirstName & " " & oBest.GetLastName, UI.Forms.frmReports.labBlue1.Text)

@@ -7,6 +7,8 @@ Public Class StartTests
                    UI.Forms.frmBackground.Show()
                    Dim splash = UI.Forms.frmSplash
                    Assert.True(splash.Visible)
+                   ' The window covers the screen before the splash measures it.
+                   Assert.InRange(MaxW, Screen.PrimaryScreen.WorkingArea.Width - 20, Screen.PrimaryScreen.WorkingArea.Width)
                    ' After the splash delay the check finds no serial and shows the licence panel.
                    Assert.True(UI.WaitFor(Function() splash.fraLicense.Visible))
                    Assert.Contains("This is not a valid serial number for The Sports Market", UI.Messages)
