@@ -1324,8 +1324,9 @@ Public Class frmMenuTop
                                 lStockQuantity = Int(.GetMPStockAmount(J) * lSelling(iStockID) / 100)
                                 iPrice = lStockQuantity * StockList.Item(iStockID).SharePrice
                                 ' An order that costs more than the player's cash is skipped
-                                ' whole, not partly filled.
-                                If iPrice <= .Cash Then
+                                ' whole, not partly filled. Sell orders, settled above, are
+                                ' passed over.
+                                If .GetMPStockAmount(J) > 0 And iPrice <= .Cash Then
                                     If lStockQuantity <= StockList.Item(iStockID).SharesOutstanding Then
                                         .Cash = .Cash - iPrice
                                         ' Adds to the slot already holding the stock, or else to

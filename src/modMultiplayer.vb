@@ -115,21 +115,21 @@ Module modMultiplayer
             ftp.Method = System.Net.WebRequestMethods.Ftp.UploadFile
             ftp.UsePassive = False
             Dim buffer(2047) As Byte
-            Dim fs As System.IO.FileStream = System.IO.File.OpenRead(sFileNameToUpload)
-            Dim dataRead As Integer
+            Using fs As System.IO.FileStream = System.IO.File.OpenRead(sFileNameToUpload)
+                Dim dataRead As Integer
 
-            Using stream As IO.Stream = ftp.GetRequestStream
-                dataRead = fs.Read(buffer, 0, buffer.Length)
-                Do While dataRead <> 0
-                    stream.Write(buffer, 0, dataRead)
+                Using stream As IO.Stream = ftp.GetRequestStream
                     dataRead = fs.Read(buffer, 0, buffer.Length)
-                Loop
-                stream.Close()
+                    Do While dataRead <> 0
+                        stream.Write(buffer, 0, dataRead)
+                        dataRead = fs.Read(buffer, 0, buffer.Length)
+                    Loop
+                    stream.Close()
+                End Using
             End Using
-            fs.Close()
             MsgBox("Your file has been successfully uploaded!")
         Catch ex As Net.WebException
-            MsgBox(ex.Response.ToString & vbCrLf & CInt(ex.Status) & vbCrLf & ex.Message)
+            MsgBox(ex.Response?.ToString & vbCrLf & CInt(ex.Status) & vbCrLf & ex.Message)
         End Try
     End Sub
 
@@ -167,10 +167,10 @@ Module modMultiplayer
             Using response As Net.FtpWebResponse = ftp.GetResponse
                 'create an stream with which to download the file
                 Using responseStream As IO.Stream = response.GetResponseStream
-                    'Use the FileStream object with FileMode.Append
-                    'to open in append mode to continuously write to the new file.
+                    'Use the FileStream object with FileMode.Create: orders already here
+                    'from an earlier download are replaced, not added to.
 
-                    Using reader As New System.IO.FileStream(sFileNameToSave, IO.FileMode.Append)
+                    Using reader As New System.IO.FileStream(sFileNameToSave, IO.FileMode.Create)
                         'Allocate input buffer and write initial zero count
                         Dim buffer(2047) As Byte
                         Dim dataBytes As Integer = 0
@@ -243,19 +243,19 @@ Module modMultiplayer
             ftp.Method = System.Net.WebRequestMethods.Ftp.UploadFile
             ftp.UsePassive = False
             Dim buffer(2047) As Byte
-            Dim fs As System.IO.FileStream = System.IO.File.OpenRead(sFileNameToUpload)
-            Dim dataRead As Integer
-            Using stream As IO.Stream = ftp.GetRequestStream
-                dataRead = fs.Read(buffer, 0, buffer.Length)
-                Do While dataRead <> 0
-                    stream.Write(buffer, 0, dataRead)
+            Using fs As System.IO.FileStream = System.IO.File.OpenRead(sFileNameToUpload)
+                Dim dataRead As Integer
+                Using stream As IO.Stream = ftp.GetRequestStream
                     dataRead = fs.Read(buffer, 0, buffer.Length)
-                Loop
-                stream.Close()
+                    Do While dataRead <> 0
+                        stream.Write(buffer, 0, dataRead)
+                        dataRead = fs.Read(buffer, 0, buffer.Length)
+                    Loop
+                    stream.Close()
+                End Using
             End Using
-            fs.Close()
         Catch ex As Net.WebException
-            MsgBox(ex.Response.ToString & vbCrLf & CInt(ex.Status) & vbCrLf & ex.Message)
+            MsgBox(ex.Response?.ToString & vbCrLf & CInt(ex.Status) & vbCrLf & ex.Message)
         End Try
     End Sub
 
@@ -353,21 +353,21 @@ Module modMultiplayer
             ftp.Proxy = Nothing
 
             Try
-                Dim reader As New System.IO.StreamReader(ftp.GetResponse().GetResponseStream())
-                Dim contents As String = reader.ReadToEnd
-                Dim files() As String = contents.Split(vbCr)
-                For Each file As String In files
-                    file = file.Trim
-                    If file = ".." Then
+                Using reader As New System.IO.StreamReader(ftp.GetResponse().GetResponseStream())
+                    Dim contents As String = reader.ReadToEnd
+                    Dim files() As String = contents.Split(vbCr)
+                    For Each file As String In files
+                        file = file.Trim
+                        If file = ".." Then
 
-                    ElseIf file = "." Then
+                        ElseIf file = "." Then
 
-                    Else
-                        i = i + 1
-                        sNames(i) = file
-                    End If
-                Next
-                reader.Close()
+                        Else
+                            i = i + 1
+                            sNames(i) = file
+                        End If
+                    Next
+                End Using
             Catch Ex As Exception
             End Try
 

@@ -134,15 +134,24 @@ Public Class MultiplayerTests
                    PlayerList.Item(1).SetMPStockAmount(600, 1)
                    PlayerList.Item(2).SetMPStockID(s, 1)
                    PlayerList.Item(2).SetMPStockAmount(300, 1)
+                   ' bob sells the 50 shares he holds of the next stock, which ann buys.
+                   Dim s2 As Short = s + 1S
+                   PlayerList.Item(2).SetStocksHeld(s2, 1)
+                   PlayerList.Item(2).SetStockAmount(50, 1)
+                   PlayerList.Item(1).SetMPStockID(s2, 2)
+                   PlayerList.Item(1).SetMPStockAmount(100, 2)
+                   PlayerList.Item(2).SetMPStockID(s2, 2)
+                   PlayerList.Item(2).SetMPStockAmount(-50, 2)
                    UI.Click(UI.Forms.frmMenuTop, "butAdvance_Click")
                    ' 600 of 900 is 66%: 396 and 198 shares.
                    Assert.Equal(396, PlayerList.Item(1).GetStockAmount(1))
                    Assert.Equal(198, PlayerList.Item(2).GetStockAmount(1))
                    Assert.Equal(6, StockList.Item(s).SharesOutstanding)
+                   Assert.Equal(0, PlayerList.Item(2).GetStocksHeld(2))
                    ' Each purchase is filed under its manager, not the Game Master who advanced.
                    Dim iBuyers = From t In Enumerable.Range(1, TransactionList.Count).Select(Function(i) TransactionList.Item(i))
                                  Where t.GetAction.StartsWith("Purchased") Select t.PlayerID
-                   Assert.Equal({1S, 2S}, iBuyers.ToArray())
+                   Assert.Equal({1S, 1S, 2S}, iBuyers.ToArray())
                End Sub)
     End Sub
 End Class
