@@ -132,7 +132,9 @@ Public Class CNewSeason
                                 End If
                             Next j
                         End If
-                    Else
+                    End If
+                    ' Every player still trading, a veteran who stays on included, has a year less.
+                    If .Trading Then
                         'MARK SHARE CONTRACTS
                         .ContractYrs -= 1
                         ' Only reaching exactly 0 releases the player; a stock that starts at 0
@@ -218,9 +220,6 @@ Public Class CNewSeason
         rDefault.Close()
         'GENERATE RANDOM ROOKIES  PER ROSTER REQ
         If iNR <= 30 Then
-            If iNR = 0 Then
-                iNR = 1
-            End If
             Dim iU As Integer
             rDefault = defaultDB.OpenRecordset("USFirstName")
             ' Random Ids below are drawn from 1 to this count, so Ids in USFirstName, USLastName
@@ -234,7 +233,7 @@ Public Class CNewSeason
             rDefault = defaultDB.OpenRecordset("Players")
             Dim iPlayers As Integer = rDefault.RecordCount
             rDefault.Close()
-            For u As Short = iNR To 30
+            For u As Short = iNR + 1 To 30
                 Dim oStock As New clsStock
                 With oStock
                     iU = Rand(1, iFirstName)

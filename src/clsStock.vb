@@ -62,7 +62,8 @@ Public Class clsStock
         If Dir(My.Application.Info.DirectoryPath & "/graphics/players/" & Trim(LCase(FirstName)) & "_" & Trim(LCase(LastName)) & ".jpg") = "" Then
             ' This is reached only when no name-based file exists, so a stored Photo never
             ' overrides that file.
-            If Dir(My.Application.Info.DirectoryPath & "/graphics/players/fac/" & Trim(Photo)) = "" Then
+            ' With no stored Photo, Dir would list the fac folder itself.
+            If Trim(Photo) = "" Or Dir(My.Application.Info.DirectoryPath & "/graphics/players/fac/" & Trim(Photo)) = "" Then
                 Return "default.jpg"
             Else
                 Return "fac/" & Trim(Photo)

@@ -200,6 +200,7 @@ Public Class frmBottom
                     PictureBox9.BackColor = Color.FromArgb(TeamList.Item(.TeamID).R, TeamList.Item(.TeamID).G, TeamList.Item(.TeamID).B)
                     ' The logo is read from graphics\logos under the application folder, named by
                     ' team abbreviation. If the file is missing, the logo is cleared.
+                    If imgLogo.Image IsNot Nothing Then imgLogo.Image.Dispose()
                     If fileExists(My.Application.Info.DirectoryPath & ("\graphics\logos\" & TeamList.Item(.TeamID).GetTeamAbb & ".gif")) Then
                         imgLogo.Image = Image.FromFile((My.Application.Info.DirectoryPath & ("\graphics\logos\" & TeamList.Item(.TeamID).GetTeamAbb & ".gif")))
                     Else
@@ -352,6 +353,10 @@ Public Class frmBottom
             ' rate of 0.90 and a player at 0.75, the bar is (0.45 / 0.60) * 75 = 56 pixels.
             StockAttributes(2) = StockAttributes(2) - 0.3
             StockAttributes(4) = StockAttributes(4) - 0.3
+            ' A stat in which no trading stock is above the bar's start gives every bar 0 width.
+            For i = 1 To 9
+                If StockAttributes(i) <= 0 Then StockAttributes(i) = Double.PositiveInfinity
+            Next i
 
             'update bars
             With StockList.Item(iStockID)
@@ -415,7 +420,11 @@ Public Class frmBottom
                 ' width, so the leader fills the bar. With a best of 30 points and a player at 24,
                 ' the bar is 24 / 30 * 75 = 60 pixels. CInt rounds halves to even.
                 PictureBox1.Width = CInt((.GetPTS(1) * ProportionVar / StockAttributes(1)) * 75)
-                PictureBox2.Width = CInt((((.GetFG2M(1) / .GetFG2A(1) * ProportionVar) - 0.3) / StockAttributes(2)) * 75)
+                If .GetFG2A(1) > 0 Then
+                    PictureBox2.Width = CInt((((.GetFG2M(1) / .GetFG2A(1) * ProportionVar) - 0.3) / StockAttributes(2)) * 75)
+                Else
+                    PictureBox2.Width = 0
+                End If
 
                 If .GetFG3A(1) > 0 Then
                     PictureBox3.Width = CInt(((.GetFG3M(1) / .GetFG3A(1) * ProportionVar) / StockAttributes(3)) * 75)

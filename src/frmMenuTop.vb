@@ -810,7 +810,11 @@ Public Class frmMenuTop
                         dTempNum2 = iRand / 100
                         .SetFG2A((.GetFG2A(1) * iPriceDivisor * dTempNum1) * (.GetMIN(2) / (.GetMIN(1) * iPriceDivisor)), 2)
                         dTempNum3 = (.GetFG2M(1) / .GetFG2A(1) * dTempNum2)
-                        .SetFG2M((.GetFG2A(2) * dTempNum3), 2)
+                        If .GetFG2A(2) > 0 Then
+                            .SetFG2M((.GetFG2A(2) * dTempNum3), 2)
+                        Else
+                            .SetFG2M(0, 2)
+                        End If
                         'FT
                         If .TeamID > 0 Then
                             dTempNum1 = TeamList.Item(.TeamID).FT

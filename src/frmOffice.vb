@@ -217,8 +217,8 @@ Public Class frmOffice
                     labCash.Text = "$" & Format(.Cash, "0.00")
                 End If
 
-                'Points amount in top right has commas - change if amount > 1,000
-                If .GamePointsTotal > 1000 Then
+                'Points amount in top right has commas - change if amount >= 1,000
+                If .GamePointsTotal >= 1000 Then
                     labPoints.Text = Format(.GamePointsTotal, "0,000.0")
                 Else
                     labPoints.Text = Format(.GamePointsTotal, "0.0")
@@ -274,7 +274,7 @@ Public Class frmOffice
 
             End With
             'Porfolio value is a constant so varies on play
-            labHoldings.Text = "$" & Format(lngCumalitiveHoldings, "0,000.00")
+            labHoldings.Text = "$" & Format(lngCumalitiveHoldings, "#,##0.00")
         End If
     End Sub
 
@@ -522,19 +522,17 @@ Public Class frmOffice
         End If
 
         butDelete.Visible = True
-        If EmailGrid.Item(3, intCurrentRow).Value = "Y" Then
-            If sEmailType = "xxx" Then
-                bAction(1).Text = "xxx"
-                bAction(2).Text = ""
-                bAction(3).Text = "xxx"
+        If EmailGrid.Item(3, intCurrentRow).Value = "Y" And sEmailType = "xxx" Then
+            bAction(1).Text = "xxx"
+            bAction(2).Text = ""
+            bAction(3).Text = "xxx"
 
-                bAction(1).Enabled = True
-                bAction(2).Enabled = False
-                bAction(3).Enabled = True
-            End If
+            bAction(1).Enabled = True
+            bAction(2).Enabled = False
+            bAction(3).Enabled = True
         Else
-            ' Non-flagged emails get a single space and disabled buttons, which lets
-            ' butDelete_Click allow deletion.
+            ' Other emails get a single space and disabled buttons, which lets butDelete_Click
+            ' allow deletion.
             bAction(1).Text = " "
             bAction(2).Text = " "
             bAction(3).Text = " "

@@ -136,7 +136,7 @@ Public Class frmStandings
             With PlayerList.Item(i)
                 ' The "0,000.0" format pads short numbers with zeros: 5 would show as "0,005.0",
                 ' so smaller totals use "0.0". 1234.5 shows as "1,234.5".
-                If .GamePointsTotal > 1000 Then
+                If .GamePointsTotal >= 1000 Then
                     dtStandings.Rows.Add(New Object() {.GetUserName, Format(.GamePointsTotal, "0,000.0"), .GamePointsTotal})
                 Else
                     dtStandings.Rows.Add(New Object() {.GetUserName, Format(.GamePointsTotal, "0.0"), .GamePointsTotal})

@@ -175,6 +175,7 @@ Public Class frmTeams
 
             ' The logo is looked up by team abbreviation. When the file is missing, no logo is
             ' shown.
+            If imgLogo.Image IsNot Nothing Then imgLogo.Image.Dispose()
             If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & ThisTeam.GetTeamAbb & ".gif") = True Then
                 imgLogo.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & ThisTeam.GetTeamAbb & ".gif")
             Else

@@ -459,7 +459,7 @@ Public Class frmTradeWindow
         ' Cash is checked before availability, so when both fail, only the cash message appears.
         If dCost > Buyer.Cash Then
             MsgBox("You do not have enough cash to complete this transaction")
-        ElseIf Val(Me.txtShares.Text) > StockList.Item(Me.cmbStock.SelectedValue).SharesOutstanding Then
+        ElseIf Val(Me.txtShares.Text) > StockList.Item(Me.cmbStock.SelectedValue).SharesOutstanding Or Val(Me.txtShares.Text) < 0 Then
             MsgBox("There are not that many shares available to purchase")
         Else
             Buyer.Cash = Buyer.Cash - dCost
@@ -555,7 +555,7 @@ Public Class frmTradeWindow
         Next
 
         ' When no slot holds this stock, iSlot stays 0 and slot 0 is what gets read.
-        If Val(Me.txtShares.Text) > Buyer.GetStockAmount(iSlot) Then
+        If Val(Me.txtShares.Text) > Buyer.GetStockAmount(iSlot) Or Val(Me.txtShares.Text) < 0 Then
             MsgBox("You do not have this many shares to sell")
         Else
             ''UPDATE PLAYER CASH

@@ -54,7 +54,7 @@ Module modAudio
 
         If g_iSound = 0 Then Exit Sub
         ' Any new sndPlaySound call ends a loop started by PlayLoopSound.
-        sndPlaySound(" ", SND_SYNC)
+        sndPlaySound(" ", SND_SYNC Or SND_NODEFAULT)
 
     End Sub
     Public Sub StopGameSounds()

@@ -347,46 +347,50 @@ Module modBinary
 
         FileOpen(1, sFile, OpenMode.Binary, OpenAccess.Read)
 
-        GetConfig()
+        Try
+            GetConfig()
 
-        iIncrements += 1
-        frmPopup.MoveBar()
+            iIncrements += 1
+            frmPopup.MoveBar()
 
-        ' The counts come from the header read just above, so the lists can only be read after
-        ' GetConfig.
-        For i = 1 To Config.iPlayers
-            GetPlayer()
-        Next i
+            ' The counts come from the header read just above, so the lists can only be read after
+            ' GetConfig.
+            For i = 1 To Config.iPlayers
+                GetPlayer()
+            Next i
 
-        iIncrements += 1
-        frmPopup.MoveBar()
+            iIncrements += 1
+            frmPopup.MoveBar()
 
-        For s = 1 To Config.iStocks
-            GetStock()
-        Next s
+            For s = 1 To Config.iStocks
+                GetStock()
+            Next s
 
-        iIncrements += 1
-        frmPopup.MoveBar()
+            iIncrements += 1
+            frmPopup.MoveBar()
 
-        For s = 1 To Config.iTransactions
-            GetTransaction()
-        Next s
+            For s = 1 To Config.iTransactions
+                GetTransaction()
+            Next s
 
-        iIncrements += 1
-        frmPopup.MoveBar()
+            iIncrements += 1
+            frmPopup.MoveBar()
 
-        For s = 1 To Config.iTeams
-            GetTeam()
-        Next s
+            For s = 1 To Config.iTeams
+                GetTeam()
+            Next s
 
-        iIncrements += 1
-        frmPopup.MoveBar()
+            iIncrements += 1
+            frmPopup.MoveBar()
 
-        GetGameInfo()
+            GetGameInfo()
 
-        iIncrements += 1
-        frmPopup.MoveBar()
-        FileClose(1)
+            iIncrements += 1
+            frmPopup.MoveBar()
+        Finally
+            ' A record that fails to read must not leave file number 1 open for the next save or load.
+            FileClose(1)
+        End Try
 
         ' This must come after GetGameInfo, because the save name used for the path is read from
         ' the file.

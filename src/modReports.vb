@@ -161,6 +161,9 @@ Module modReports
                         If GetStarRating(.StockID) <= 7 Then
                             iVar = Rand(-7, 7)
                             iValue = GetScore(.StockID, 1) * (1 + (iVar / 100))
+                        Else
+                            ' Stars stay off the first turn's list.
+                            iValue = 0
                         End If
                     Else
                         ' Current score minus the mean of scores 2 and 3: 90 - (70 + 60) / 2 = 25.

@@ -133,6 +133,7 @@ Public Class JobTests
                      Assert.Contains("You do not have enough cash to complete this transaction", UI.Messages)
                      order(151, "butOpen_Click")
                      Assert.Contains("There are not that many shares available to purchase", UI.Messages)
+                     order(-10, "butOpen_Click")
                      Assert.Equal(100000, ann.Cash)
 
                      order(100, "butOpen_Click")
@@ -144,11 +145,27 @@ Public Class JobTests
 
                      order(101, "butClose_Click")
                      Assert.Contains("You do not have this many shares to sell", UI.Messages)
+                     order(-10, "butClose_Click")
                      order(100, "butClose_Click")
                      Assert.InRange(ann.Cash, 99999, 100001)
                      Assert.Equal(0, ann.GetStocksHeld(1))
                      Assert.Equal(150, StockList.Item(id).SharesOutstanding)
                      Assert.StartsWith("Sold 100 shares of", TransactionList.Item(TransactionList.Count).GetAction)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BottomBarsAreEmptyForAStatNotPlayed()
+        InLeague("Job Bars",
+                 Sub()
+                     ' A player with no two-point attempts, in a league where no one has blocked.
+                     Dim players = Enumerable.Range(31, StockList.Count - 30).Where(Function(i) StockList.Item(i).Trading).ToList()
+                     players.ForEach(Sub(i) StockList.Item(i).SetBLK(0, 1))
+                     StockList.Item(players(0)).SetFG2A(0, 1)
+                     StockList.Item(players(0)).SetFG2M(0, 1)
+                     UI.Forms.frmTradeWindow.FindID(players(0))
+                     Assert.Equal(0, UI.Forms.frmBottom.PictureBox2.Width)
+                     Assert.Equal(0, UI.Forms.frmBottom.PictureBox8.Width)
                  End Sub)
     End Sub
 

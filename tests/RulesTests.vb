@@ -111,6 +111,23 @@ Public Class RulesTests
     End Function
 
     <Fact>
+    Public Sub FirstTurnHottestStreaksLeaveTheStarsOut()
+        UI.Run(Sub()
+                   Game.NewLeague("Rules Reports")
+                   ' Only a lesser player with a positive score, and a star after him, trade.
+                   Dim players = Enumerable.Range(TeamList.Count + 1, StockList.Count - TeamList.Count)
+                   Dim lesser = players.First(Function(i) GetStarRating(i) <= 7 AndAlso GetScore(i, 1) > 0)
+                   Dim star = players.First(Function(i) i > lesser AndAlso GetStarRating(i) > 7)
+                   For Each i In players
+                       StockList.Item(i).Trading = (i = lesser Or i = star)
+                   Next
+                   NewReports()
+                   Assert.Equal(lesser, GameInfo.GetReports(4, 1))
+                   Assert.Equal(0, GameInfo.GetReports(4, 2))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BinarySaveGivesTheSameLeagueBack()
         UI.Run(Sub()
                    Game.NewLeague("Rules Save")
