@@ -182,7 +182,7 @@ Public Class CNewSeason
         For i As Short = 1 To PlayerList.Count
             If PlayerList.Item(i).Active Then
                 Dim strDB As String = My.Application.Info.DirectoryPath & "\saves\" & PlayerList.Item(i).GetUserName & ".pyr"
-                DAODBEngine_definst.SetOption(62, 15000)
+                DAODBEngine_definst.SetOption(DAO.SetOptionEnum.dbMaxLocksPerFile, 15000)
                 ' Each user's save file is opened exclusively and writable; every active user gets
                 ' the same retirement list, just the heading when nobody retired.
                 dbGame = DAODBEngine_definst.OpenDatabase(strDB, True, False, ";pwd=<db-password>")

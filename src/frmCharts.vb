@@ -117,7 +117,7 @@ Public Class frmCharts
 #End Region
 
     Private Sub butTrade_Click(sender As Object, e As System.EventArgs) Handles butTrade.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         frmTradeWindow.Visible = True
         frmTradeWindow.BringToFront()

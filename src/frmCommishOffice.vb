@@ -52,7 +52,7 @@ Public Class frmCommishOffice
     Private Sub butDownload_Click(sender As System.Object, e As System.EventArgs) Handles butDownload.Click
         Dim u As Int16
 
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         For u = 1 To PlayerList.Count
             DownloadFiles(PlayerList.Item(u).GetUserName & ".smx")
@@ -89,7 +89,7 @@ Public Class frmCommishOffice
     Private Sub butDelete_Click(sender As System.Object, e As System.EventArgs) Handles butDelete.Click
         Dim u As Int16
 
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         For u = 1 To PlayerList.Count
             ' These are the same .smx names that the download step fetches.

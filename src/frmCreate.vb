@@ -52,7 +52,7 @@ Public Class frmCreate
     End Sub
 
     Private Sub butCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCancel.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         Me.Close()
         frmMainMenu.Visible = True
     End Sub
@@ -65,7 +65,7 @@ Public Class frmCreate
         Dim iManagers As Short = 0
         Dim i As Short, j As Short
 
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         ' The league and user names become file and folder names under saves\.
         If sLeague = "" Then

@@ -11,7 +11,7 @@ Public Class frmCredits
     End Sub
 
     Private Sub butClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butClose.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         Me.Close()
     End Sub
 End Class

@@ -13,12 +13,12 @@ Public Class frmExitGame
     End Sub
 
     Private Sub butCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCancel.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         Me.Close()
     End Sub
 
     Private Sub butContinue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butContinue.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         ' Stop the ticker
         My.Forms.frmMenuBottom.TickerTimer.Enabled = False

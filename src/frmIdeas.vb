@@ -163,14 +163,14 @@ Public Class frmIdeas
     End Sub
 
     Private Sub butTrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butTrade.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")                  'Play sound
+        PlayNonLoopSound(True, BEEP_SOUND)                  'Play sound
 
         frmTradeWindow.Visible = True                                       'Bring trade window forward
         frmTradeWindow.BringToFront()
     End Sub
 
     Private Sub butSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butSearch.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")                  'Play sound
+        PlayNonLoopSound(True, BEEP_SOUND)                  'Play sound
 
         ' Only the grid about to be filled is cleared, so the other two keep their earlier results
         ' for comparison.

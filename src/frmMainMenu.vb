@@ -79,7 +79,7 @@ Public Class frmMainMenu
         Dim formResult As Integer
         Dim fileOpener As New OpenFileDialog()
 
-        Call PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        Call PlayNonLoopSound(True, BEEP_SOUND)
 
         'hide buttons
         Me.butLoad.Visible = False
@@ -131,7 +131,7 @@ Public Class frmMainMenu
 
     Private Sub butCreateNewClick()
 
-        Call PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        Call PlayNonLoopSound(True, BEEP_SOUND)
 
         frmCreate.Show()
 
@@ -139,7 +139,7 @@ Public Class frmMainMenu
 
     Private Sub butDownloadClick()
 
-        Call PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        Call PlayNonLoopSound(True, BEEP_SOUND)
 
         DownloadGameFiles(1)
         DownloadGameFiles(2)
@@ -200,12 +200,12 @@ Public Class frmMainMenu
     End Sub
 
     Private Sub butCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCancel.Click
-        Call PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        Call PlayNonLoopSound(True, BEEP_SOUND)
         fraLicense.Visible = False
     End Sub
     Private Sub labLicense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles labLicense.Click
 
-        Call PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        Call PlayNonLoopSound(True, BEEP_SOUND)
 
         labGameLicense.Text = labLicense.Text
         ' Compares against the designer's default text, so deactivation stays disabled until

@@ -31,8 +31,8 @@ Public Class frmMenuTop
     Protected Overrides ReadOnly Property CreateParams() As CreateParams
         Get
             Dim cp As CreateParams = MyBase.CreateParams
-            ' The extra style bit is ORed in, so the base form's extended styles are kept.
-            cp.ExStyle = cp.ExStyle Or 33554432
+            ' &H2000000 is WS_EX_COMPOSITED, ORed in so the base form's extended styles are kept.
+            cp.ExStyle = cp.ExStyle Or &H2000000
             Return cp
         End Get
     End Property
@@ -167,7 +167,7 @@ Public Class frmMenuTop
     End Sub
 
     Private Sub butMain_Click(sender As Object, e As EventArgs) Handles butMain.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         frmExitGame.Show()
     End Sub
 
@@ -185,7 +185,7 @@ Public Class frmMenuTop
         Dim sCopy As String
         Dim saveFileDialog As New SaveFileDialog()
 
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         saveFileDialog.InitialDirectory = My.Application.Info.DirectoryPath + "\saves"
         saveFileDialog.Title = "Available Saved Games"
         saveFileDialog.DefaultExt = "*.rentelio"
@@ -271,30 +271,30 @@ Public Class frmMenuTop
     End Sub
 
     Private Sub butSoundOn_Click(sender As Object, e As EventArgs) Handles butSoundOn.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         g_iSound = 0
         butSoundOn.Visible = False
     End Sub
 
     Private Sub butSoundOff_Click(sender As Object, e As EventArgs) Handles butSoundOff.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         g_iSound = 1
         butSoundOn.Visible = True
     End Sub
 
     Private Sub butHelp_Click(sender As Object, e As EventArgs) Handles butHelp.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         ' A null operation opens the PDF with its default verb.
         ShellExecute(0&, "", My.Application.Info.DirectoryPath + "\help\RENTELIOHelp.pdf", "", "", 1)
     End Sub
 
     Private Sub butCredits_Click(sender As Object, e As EventArgs) Handles butCredits.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         frmCredits.Show()
     End Sub
 
     Private Sub butEmail_Click(sender As Object, e As EventArgs) Handles butEmail.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         TimesToSim = 0
         ' UserLoaded 0 is the Game Master, who gets frmCommishOffice instead of a manager office.
@@ -310,7 +310,7 @@ Public Class frmMenuTop
     End Sub
 
     Private Sub butClipboard_Click(sender As Object, e As EventArgs) Handles butClipboard.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         ' Notes belong to a manager, so nothing opens for the Game Master (UserLoaded 0).
         If UserLoaded > 0 Then
             frmNotes.ShowNotes()
@@ -357,7 +357,7 @@ Public Class frmMenuTop
         ReDim iMinDist(4)
         ReDim iTank(3)
 
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         ' Both buttons are disabled before the DoEvents below, which could otherwise process
         ' another Advance click.
         butAdvance.Enabled = False
@@ -382,7 +382,7 @@ Public Class frmMenuTop
         If (GameInfo.IsMP) Then
             ProcessMP()
         End If
-        DAODBEngine_definst.SetOption(62, 15000)
+        DAODBEngine_definst.SetOption(DAO.SetOptionEnum.dbMaxLocksPerFile, 15000)
         db = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath + "\saves\working.rentelio", True, False)
         StockPriceRS = db.OpenRecordset("StockPrices")
         StatsRS = db.OpenRecordset("Stats")
@@ -1038,7 +1038,7 @@ Public Class frmMenuTop
             If bUpdatedPortfolio = True Then
                 'SEND PLAYERS THE DIVIDENDS EMAIL
                 Dim sPFFile As String = My.Application.Info.DirectoryPath + "\saves\" & PlayerList.Item(I).GetUserName & ".pyr"
-                DAODBEngine_definst.SetOption(62, 15000)
+                DAODBEngine_definst.SetOption(DAO.SetOptionEnum.dbMaxLocksPerFile, 15000)
                 db = DAODBEngine_definst.OpenDatabase(sPFFile, True, False, ";pwd=YOUR_DB_PASSWORD")
                 StockPriceRS = db.OpenRecordset("Emails")
                 StockPriceRS.AddNew()
@@ -1112,14 +1112,14 @@ Public Class frmMenuTop
     End Sub
 
     Private Sub butAction_Click(sender As Object, e As EventArgs) Handles butAction.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         If butAction.Text = " " Then Exit Sub
 
     End Sub
 
     Private Sub butStandings_Click(sender As Object, e As EventArgs) Handles butStandings.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         frmStandings.Show()
         UnloadActiveForms("frmStandings")
     End Sub
@@ -1129,7 +1129,7 @@ Public Class frmMenuTop
     End Sub
 
     Private Sub butReports_Click(sender As Object, e As EventArgs) Handles butReports.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         frmReports.Show()
         UnloadActiveForms("frmReports")
     End Sub
@@ -1139,7 +1139,7 @@ Public Class frmMenuTop
     End Sub
 
     Private Sub butCharts_Click(sender As Object, e As EventArgs) Handles butCharts.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         frmCharts.Show()
         UnloadActiveForms("frmCharts")
     End Sub
@@ -1149,7 +1149,7 @@ Public Class frmMenuTop
     End Sub
 
     Private Sub butIdeas_Click(sender As Object, e As EventArgs) Handles butIdeas.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         frmIdeas.Show()
         UnloadActiveForms("frmIdeas")
     End Sub
@@ -1159,7 +1159,7 @@ Public Class frmMenuTop
     End Sub
 
     Private Sub butTransactions_Click(sender As Object, e As EventArgs) Handles butTransactions.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         frmTransactions.Show()
         UnloadActiveForms("frmTransactions")
     End Sub
@@ -1169,7 +1169,7 @@ Public Class frmMenuTop
     End Sub
 
     Private Sub butTeams_Click(sender As Object, e As EventArgs) Handles butTeams.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         frmTeams.Show()
         UnloadActiveForms("frmTeams")
     End Sub
@@ -1179,7 +1179,7 @@ Public Class frmMenuTop
     End Sub
 
     Private Sub butOffice_Click(sender As Object, e As EventArgs) Handles butOffice.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         TimesToSim = 0
         ShowOffice()
     End Sub

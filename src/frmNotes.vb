@@ -67,7 +67,7 @@ Public Class frmNotes
     End Sub
 
     Private Sub butClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butClose.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         Me.Close()
     End Sub
 End Class

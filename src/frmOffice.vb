@@ -395,21 +395,21 @@ Public Class frmOffice
     End Sub
 
     Private Sub butNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butNext.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         intCurrentRow = intCurrentRow + 1
         intEmailID = EmailGrid.Item(4, intCurrentRow).Value
         DisplayEmail()
     End Sub
 
     Private Sub butLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butLast.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         intCurrentRow = intCurrentRow - 1
         intEmailID = EmailGrid.Item(4, intCurrentRow).Value
         DisplayEmail()
     End Sub
 
     Private Sub butDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butDelete.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         If chkDeleteAll.CheckState = CheckState.Unchecked Then
             intEmailID = EmailGrid.Item(4, intCurrentRow).Value
@@ -571,7 +571,7 @@ Public Class frmOffice
         Dim intIndex As Short
         Dim intAction As Short
 
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         For intIndex = 1 To 3
             ' All three buttons are disabled whichever one was clicked.
@@ -708,7 +708,7 @@ Public Class frmOffice
     Private Sub butTrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butTrade.Click
 
         ' Trade Button is created but then the trading screen is selected
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         frmTradeWindow.Visible = True
         frmTradeWindow.BringToFront()
 
@@ -717,7 +717,7 @@ Public Class frmOffice
     Private Sub butTweet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butTweet.Click
 
         'Media icon loads social media page
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         frmSocialMedia.RefreshPage()
         frmSocialMedia.Visible = True
         frmSocialMedia.BringToFront()
@@ -741,7 +741,7 @@ Public Class frmOffice
     '===================================================='
 
     Private Sub butUpload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butUpload.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         'Save multiplayer binary then switch computers
         If GameInfo.IsMP = True Then

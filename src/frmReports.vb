@@ -109,12 +109,12 @@ Public Class frmReports
     End Sub
 
     Private Sub butTrade_Click(sender As Object, e As EventArgs) Handles butTrade.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         frmTradeWindow.Visible = True
         frmTradeWindow.BringToFront()
     End Sub
     Private Sub Blue_Click(sender As Object, e As EventArgs)
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         Dim X As Int16
         Dim Click As Int16
         ' The position of the clicked label in its array is the report slot to open.
@@ -130,7 +130,7 @@ Public Class frmReports
 
     End Sub
     Private Sub Yellow_Click(sender As Object, e As EventArgs)
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         Dim X As Int16
         Dim Click As Int16
         For X = 1 To 10
@@ -145,7 +145,7 @@ Public Class frmReports
 
     End Sub
     Private Sub Green_Click(sender As Object, e As EventArgs)
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         Dim X As Int16
         Dim Click As Int16
         For X = 1 To 10
@@ -159,7 +159,7 @@ Public Class frmReports
 
     End Sub
     Private Sub Orange_Click(sender As Object, e As EventArgs)
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         Dim X As Int16
         Dim Click As Int16
         For X = 1 To 10
@@ -173,7 +173,7 @@ Public Class frmReports
 
     End Sub
     Private Sub Red_Click(sender As Object, e As EventArgs)
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         Dim X As Int16
         Dim Click As Int16
         For X = 1 To 10

@@ -63,26 +63,26 @@ Public Class frmSocialMedia
     End Sub
 
     Private Sub labFacebook_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles labFacebook.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         ' A null operation runs the default verb, and show command 1 opens the window normally.
         ShellExecute(0, "", "www.facebook.com/pages/Sample-Games/100000000000001", "", "", 1)
     End Sub
 
     Private Sub labTwitter1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles labTwitter1.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         ShellExecute(0, "", "www.twitter.com/samplegames", "", "", 1)
     End Sub
 
     Private Sub labTwitter2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles labTwitter2.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         ShellExecute(0, "", "www.twitter.com/samplegamesnews", "", "", 1)
     End Sub
 
     Private Sub butCloseFrame_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCloseFrame.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         Me.Visible = False
     End Sub
 

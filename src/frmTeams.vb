@@ -151,7 +151,7 @@ Public Class frmTeams
     'Desc 	: Toggles trade window
     Private Sub butTrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butTrade.Click
 
-        Call PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        Call PlayNonLoopSound(True, BEEP_SOUND)
 
         frmTradeWindow.Visible = True
         frmTradeWindow.BringToFront()

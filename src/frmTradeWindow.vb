@@ -448,7 +448,7 @@ Public Class frmTradeWindow
         End If
     End Sub
     Private Sub butOpen_Click(sender As System.Object, e As System.EventArgs) Handles butOpen.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         Dim i As Int16, dCost As Double
         Dim Buyer As clsPlayer, tTrans As clsTransaction, sAction As String
@@ -535,7 +535,7 @@ Public Class frmTradeWindow
     End Sub
 
     Private Sub butClose_Click(sender As System.Object, e As System.EventArgs) Handles butClose.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
 
         Dim i As Int16, dCost As Double, sAction As String
         Dim Buyer As clsPlayer, tTrans As clsTransaction, iSlot As Int16
@@ -641,7 +641,7 @@ Public Class frmTradeWindow
     ''' window.
     ''' </summary>
     Private Sub butCloseFrame_Click(sender As System.Object, e As System.EventArgs) Handles butCloseFrame.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        PlayNonLoopSound(True, BEEP_SOUND)
         Me.Visible = False
     End Sub
     ''' <summary>
