@@ -63,7 +63,7 @@ Public Class CNewSeason
                         If iPercentile <= iPercentChance Then
                             'RETIRE PLAYER
                             '   a- reset stock
-                            strNews = strNews & .GetFirstName & " " & .GetLastName & " (" & CStr(.Experience) & " yrs. exp.)" & vbCrLf
+                            strNews = strNews & .GetFirstName & " " & .GetLastName & " (" & .Experience & " yrs. exp.)" & vbCrLf
                             If StockList.Item(i).TeamID > 0 Then
                                 For j As Short = 1 To 10
                                     ' Roster slots are matched against StockID while RunFA_Draft

@@ -371,7 +371,7 @@ Public Class frmMenuTop
             .imgProgressBar.Visible = True
             ' The bar moves one step per player stock and per PlayerList entry, and is forced full
             ' at the end.
-            iProgress = CType((PlayerList.Count() + StockList.Count()), Short) + 1
+            iProgress = PlayerList.Count() + StockList.Count() + 1
             iIncrements = 0
             .labMessage.Text = ("Simulating Turn")
             System.Windows.Forms.Application.DoEvents()
@@ -845,7 +845,7 @@ Public Class frmMenuTop
                     ' history row stores LastPrice, the pre-repricing price, under the Quarter and
                     ' Year as they stand before they advance.
                     .LastPrice = .SharePrice
-                    .SharePrice = GetSharePrice(CType(.StockID, Short), 2)
+                    .SharePrice = GetSharePrice(.StockID, 2)
                     ' Streak moves one step toward zero each quarter. At zero a new one is drawn
                     ' as Rand(-8, 8) × 10, which changes both its length and its sign. A draw of 0
                     ' is redrawn next quarter.
@@ -980,9 +980,9 @@ Public Class frmMenuTop
                                 With oTransaction
                                     Dim sReport As String
                                     If dYield < 1000 Then ' Create a Trade Transaction For screen reference
-                                        sReport = "Dividend of $" & Format(dYield, "0.00") & " paid on " & StockList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetFirstName & " " & StockList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetLastName & " (QUARTER " & CType(GameInfo.Quarter, Integer) & " YEAR " & CType(GameInfo.Year, Integer) & ")"
+                                        sReport = "Dividend of $" & Format(dYield, "0.00") & " paid on " & StockList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetFirstName & " " & StockList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetLastName & " (QUARTER " & GameInfo.Quarter & " YEAR " & GameInfo.Year & ")"
                                     Else
-                                        sReport = "Dividend of $" & Format(dYield, "0,000.00") & " paid on " & StockList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetFirstName & " " & StockList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetLastName & " (QUARTER " & CType(GameInfo.Quarter, Integer) & " YEAR " & CType(GameInfo.Year, Integer) & ")"
+                                        sReport = "Dividend of $" & Format(dYield, "0,000.00") & " paid on " & StockList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetFirstName & " " & StockList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetLastName & " (QUARTER " & GameInfo.Quarter & " YEAR " & GameInfo.Year & ")"
                                     End If
                                     .SetAction(sReport)
                                     .PlayerID = PlayerList.Item(I).PlayerID
@@ -1013,12 +1013,12 @@ Public Class frmMenuTop
                                     With oTransaction
                                         Dim sReport As String
                                         If dYield < 1000 Then ' Create a Trade Transaction for screen reference
-                                            sReport = "Dividend of $" & Format(dYield, "0.00") & " paid on " & StockList.Item(TeamList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetPlayers(K)).GetFirstName & " " & StockList.Item(TeamList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetPlayers(K)).GetLastName & "* (QUARTER " & CType(GameInfo.Quarter, Integer) & " YEAR " & CType(GameInfo.Year, Integer) & ")"
+                                            sReport = "Dividend of $" & Format(dYield, "0.00") & " paid on " & StockList.Item(TeamList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetPlayers(K)).GetFirstName & " " & StockList.Item(TeamList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetPlayers(K)).GetLastName & "* (QUARTER " & GameInfo.Quarter & " YEAR " & GameInfo.Year & ")"
                                         Else
-                                            sReport = "Dividend of $" & Format(dYield, "0,000.00") & " paid on " & StockList.Item(TeamList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetPlayers(K)).GetFirstName & " " & StockList.Item(TeamList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetPlayers(K)).GetLastName & "* (QUARTER " & CType(GameInfo.Quarter, Integer) & " YEAR " & CType(GameInfo.Year, Integer) & ")"
+                                            sReport = "Dividend of $" & Format(dYield, "0,000.00") & " paid on " & StockList.Item(TeamList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetPlayers(K)).GetFirstName & " " & StockList.Item(TeamList.Item(PlayerList.Item(I).GetStocksHeld(J)).GetPlayers(K)).GetLastName & "* (QUARTER " & GameInfo.Quarter & " YEAR " & GameInfo.Year & ")"
                                         End If
                                         .SetAction(sReport)
-                                        .PlayerID = CType(PlayerList.Item(I).PlayerID, Short)
+                                        .PlayerID = PlayerList.Item(I).PlayerID
                                         .StockID = PlayerList.Item(I).GetStocksHeld(J)
                                         .Turn = GameInfo.Turn
                                         .Year = GameInfo.Year
@@ -1219,8 +1219,8 @@ Public Class frmMenuTop
                         If .GetMPStockID(J) > 0 Then
                             If .GetMPStockAmount(J) < 0 Then
                                 ' player is attempting to sell stock
-                                lStockQuantity = CType(.GetMPStockAmount(J) * -1, Integer)
-                                iStockID = CType(.GetMPStockID(J), Integer)
+                                lStockQuantity = .GetMPStockAmount(J) * -1
+                                iStockID = .GetMPStockID(J)
                                 iPrice = lStockQuantity * StockList.Item(iStockID).SharePrice
                                 ' find the portfolio slot holding this stock
                                 For L = 1 To 500
@@ -1259,7 +1259,7 @@ Public Class frmMenuTop
                                     ' create transaction
                                     oTransaction = New clsTransaction()
                                     With oTransaction
-                                        sReport = "Sold " & lStockQuantity & " shares of " & StockList.Item(iStockID).GetFirstName & " " & StockList.Item(iStockID).GetLastName & " at $" & Format(StockList.Item(iStockID).SharePrice, "0.00") & " per share. (QUARTER " & CType(GameInfo.Quarter, Integer) & " YEAR " & CType(GameInfo.Year, Integer) & ")"
+                                        sReport = "Sold " & lStockQuantity & " shares of " & StockList.Item(iStockID).GetFirstName & " " & StockList.Item(iStockID).GetLastName & " at $" & Format(StockList.Item(iStockID).SharePrice, "0.00") & " per share. (QUARTER " & GameInfo.Quarter & " YEAR " & GameInfo.Year & ")"
                                         .SetAction(sReport)
                                         .PlayerID = I
                                         .StockID = CType(iStockID, Short)
@@ -1353,7 +1353,7 @@ Public Class frmMenuTop
                                         StockList.Item(iStockID).SharesOutstanding = StockList.Item(iStockID).SharesOutstanding - lStockQuantity
                                         oTransaction = New clsTransaction()
                                         With oTransaction
-                                            sReport = "Purchased " & lStockQuantity & " shares of " & StockList.Item(iStockID).GetFirstName & " " & StockList.Item(iStockID).GetLastName & " at $" & Format(StockList.Item(iStockID).SharePrice, "0.00") & " per share. (QUARTER " & CType(GameInfo.Quarter, Integer) & " YEAR " & CType(GameInfo.Year, Integer) & ")"
+                                            sReport = "Purchased " & lStockQuantity & " shares of " & StockList.Item(iStockID).GetFirstName & " " & StockList.Item(iStockID).GetLastName & " at $" & Format(StockList.Item(iStockID).SharePrice, "0.00") & " per share. (QUARTER " & GameInfo.Quarter & " YEAR " & GameInfo.Year & ")"
                                             .SetAction(sReport)
                                             .PlayerID = I
                                             .StockID = CType(iStockID, Short)

@@ -98,11 +98,11 @@ Public Class frmTeams
         If MaxH >= 962 Then
             ' Int floors the gap. Example: Height 900, header 30, body 576 gives
             ' (900-10-30-576-200)/3 = 28.
-            Gap = CShort(Int((Height - 10 - fraHeader.Height - fraBody.Height - 200) / 3))
+            Gap = Int((Height - 10 - fraHeader.Height - fraBody.Height - 200) / 3)
             fraBody.Top = 10 + fraHeader.Height + Gap
         Else
             ' On shorter screens the body is centred in the space below the header.
-            fraBody.Top = CType((Height - 10 - fraHeader.Height - fraBody.Height) / 2 + 10 + fraHeader.Height, Integer)
+            fraBody.Top = (Height - 10 - fraHeader.Height - fraBody.Height) / 2 + 10 + fraHeader.Height
         End If
 
         ' At 1570 pixels and wider the trade button is hidden. Between 1570 and 1869 the body is
@@ -337,7 +337,7 @@ Public Class frmTeams
         ' RowIndex -1 is the header row. CellEnter also fires for each cell change within a row,
         ' so FindID can run again for the same player.
         If e.RowIndex > -1 Then
-            frmTradeWindow.FindID(CInt(RosterGrid.Item(14, e.RowIndex).Value))
+            frmTradeWindow.FindID(RosterGrid.Item(14, e.RowIndex).Value)
         End If
 
     End Sub

@@ -473,12 +473,12 @@ Public Class frmTradeWindow
                     Buyer.SetStockAmount(Val(Me.txtShares.Text) + Buyer.GetStockAmount(i), i)
                     ' The slot's cost accumulates the total amount paid across purchases, not a
                     ' per-share price.
-                    Buyer.SetStockCost(dCost + Buyer.GetStockCost(i), CShort(i))
+                    Buyer.SetStockCost(dCost + Buyer.GetStockCost(i), i)
                     i = 500
                 ElseIf Buyer.GetStocksHeld(i) = 0 Then
                     Buyer.SetStocksHeld(Me.cmbStock.SelectedValue, i)
                     Buyer.SetStockAmount(Val(Me.txtShares.Text), i)
-                    Buyer.SetStockCost(dCost, CShort(i))
+                    Buyer.SetStockCost(dCost, i)
                     i = 500
                 End If
             Next
@@ -491,9 +491,9 @@ Public Class frmTradeWindow
                 For i = 1 To 500
                     ' In a multiplayer game the order is also appended to the first free MP slot.
                     ' Buys store a positive amount and sells store a negative one.
-                    If Buyer.GetMPStockID(CShort(i)) = 0 Then
-                        Call Buyer.SetMPStockID(Me.cmbStock.SelectedValue, CShort(i))
-                        Call Buyer.SetMPStockAmount(Val(Me.txtShares.Text), CShort(i))
+                    If Buyer.GetMPStockID(i) = 0 Then
+                        Call Buyer.SetMPStockID(Me.cmbStock.SelectedValue, i)
+                        Call Buyer.SetMPStockAmount(Val(Me.txtShares.Text), i)
 
                         i = 500
                     End If
@@ -569,15 +569,15 @@ Public Class frmTradeWindow
                 Buyer.SetStockCost(Buyer.GetStockCost(iSlot) - dCost, iSlot)
             Else
                 ''REMOVE ALL SHARES - RECALIBRATE Buyer.cHOLDINGS
-                Buyer.SetStockAmount(0, CShort(iSlot))
-                Buyer.SetStockCost(0, CShort(iSlot))
+                Buyer.SetStockAmount(0, iSlot)
+                Buyer.SetStockCost(0, iSlot)
                 ' Selling out a holding shifts every later slot down by one so held stocks stay
                 ' packed from slot 1. The buy loop takes the first empty slot it reaches, so a gap
                 ' before an existing holding of the same stock would open a second slot for it.
                 For i = iSlot To 499
-                    Buyer.SetStocksHeld(Buyer.GetStocksHeld(i + 1), CShort(i))
-                    Buyer.SetStockAmount(Buyer.GetStockAmount(i + 1), CShort(i))
-                    Buyer.SetStockCost(Buyer.GetStockCost(i + 1), CShort(i))
+                    Buyer.SetStocksHeld(Buyer.GetStocksHeld(i + 1), i)
+                    Buyer.SetStockAmount(Buyer.GetStockAmount(i + 1), i)
+                    Buyer.SetStockCost(Buyer.GetStockCost(i + 1), i)
 
                 Next
                 ' After the shift, slot 500 still holds a copy of what was already moved into slot
@@ -593,10 +593,10 @@ Public Class frmTradeWindow
             ''Multiplayer Game - Add this transaction to Player's MPStock List
             If GameInfo.IsMP = True Then
                 For i = 1 To 500
-                    If Buyer.GetMPStockID(CShort(i)) = 0 Then
-                        Call Buyer.SetMPStockID(Me.cmbStock.SelectedValue, CShort(i))
+                    If Buyer.GetMPStockID(i) = 0 Then
+                        Call Buyer.SetMPStockID(Me.cmbStock.SelectedValue, i)
                         ' The negative amount marks this MP entry as a sale.
-                        Call Buyer.SetMPStockAmount(Val(Me.txtShares.Text) * -1, CShort(i))
+                        Call Buyer.SetMPStockAmount(Val(Me.txtShares.Text) * -1, i)
 
                         i = 500
                     End If
