@@ -81,10 +81,10 @@ Public Class frmBottom
     ''' minus LastPrice. Slot 0 of each array is unused.
     ''' </summary>
     Public Sub UpdateWinLoss()
-        Dim StockLastRanking(7) As Integer
-        Dim StockBestRanking(7) As Integer
-        Dim StockLastDiff(7) As Double
-        Dim StockBestDiff(7) As Double
+        Dim GainerRanking(7) As Integer
+        Dim LoserRanking(7) As Integer
+        Dim GainerDiff(7) As Double
+        Dim LoserDiff(7) As Double
         Dim WinLoss As Double
         Dim iCount As Integer
         Dim i, j As Short
@@ -93,10 +93,10 @@ Public Class frmBottom
         ''Get largest A or previous value ''''''''''''''''''''''''
 
         For iCount = 1 To 7
-            StockLastRanking(7) = 0
-            StockBestRanking(7) = 0
-            StockLastDiff(7) = 0
-            StockBestDiff(7) = 0
+            GainerRanking(7) = 0
+            LoserRanking(7) = 0
+            GainerDiff(7) = 0
+            LoserDiff(7) = 0
         Next iCount
 
         ' The first TeamList.Count entries of StockList are left out of the rankings, the same IDs
@@ -118,14 +118,14 @@ Public Class frmBottom
                     ' > keeps the earlier stock ahead on a tie. With diffs 3, 2, 1 and a new 2.5,
                     ' the list becomes 3, 2.5, 2, 1.
                     For j = 1 To 7
-                        If WinLoss > StockLastDiff(j) Then
+                        If WinLoss > GainerDiff(j) Then
                             For i = 7 To j + 1 Step -1
-                                StockLastRanking(i) = StockLastRanking(i - 1)
-                                StockLastDiff(i) = StockLastDiff(i - 1)
+                                GainerRanking(i) = GainerRanking(i - 1)
+                                GainerDiff(i) = GainerDiff(i - 1)
                             Next i
 
-                            StockLastRanking(j) = StockList.Item(k).StockID
-                            StockLastDiff(j) = StockList.Item(k).SharePrice - StockList.Item(k).LastPrice
+                            GainerRanking(j) = StockList.Item(k).StockID
+                            GainerDiff(j) = StockList.Item(k).SharePrice - StockList.Item(k).LastPrice
                             j = 7
                         End If
                     Next j
@@ -134,14 +134,14 @@ Public Class frmBottom
                     ' the largest fall first.
                     WinLoss = WinLoss * -1
                     For j = 1 To 7
-                        If WinLoss > StockBestDiff(j) Then
+                        If WinLoss > LoserDiff(j) Then
                             For i = 7 To j + 1 Step -1
-                                StockBestRanking(i) = StockBestRanking(i - 1)
-                                StockBestDiff(i) = StockBestDiff(i - 1)
+                                LoserRanking(i) = LoserRanking(i - 1)
+                                LoserDiff(i) = LoserDiff(i - 1)
                             Next i
 
-                            StockBestRanking(j) = StockList.Item(k).StockID
-                            StockBestDiff(j) = StockList.Item(k).LastPrice - StockList.Item(k).SharePrice
+                            LoserRanking(j) = StockList.Item(k).StockID
+                            LoserDiff(j) = StockList.Item(k).LastPrice - StockList.Item(k).SharePrice
                             j = 7
                         End If
                     Next j
@@ -154,9 +154,9 @@ Public Class frmBottom
         For iCount = 1 To 7
             ' A zero ID marks the first empty slot, so listing stops there. The StockID is used
             ' directly as the StockList index.
-            If StockLastRanking(iCount) > 0 Then
-                labGainers.Text = labGainers.Text & StockList.Item(StockLastRanking(iCount)).GetFirstName & " " & StockList.Item(StockLastRanking(iCount)).GetLastName & " $" _
-                    & Format(StockList.Item(StockLastRanking(iCount)).SharePrice - StockList.Item(StockLastRanking(iCount)).LastPrice, "0.00") & vbNewLine
+            If GainerRanking(iCount) > 0 Then
+                labGainers.Text = labGainers.Text & StockList.Item(GainerRanking(iCount)).GetFirstName & " " & StockList.Item(GainerRanking(iCount)).GetLastName & " $" _
+                    & Format(StockList.Item(GainerRanking(iCount)).SharePrice - StockList.Item(GainerRanking(iCount)).LastPrice, "0.00") & vbNewLine
             Else
                 iCount = 7
             End If
@@ -164,11 +164,11 @@ Public Class frmBottom
 
         labLosers.Text = ""
         For iCount = 1 To 7
-            If StockBestRanking(iCount) > 0 Then
+            If LoserRanking(iCount) > 0 Then
                 ' Losers print SharePrice minus LastPrice, so their amounts appear negative, such
                 ' as $-1.25.
-                labLosers.Text = labLosers.Text & StockList.Item(StockBestRanking(iCount)).GetFirstName & " " & StockList.Item(StockBestRanking(iCount)).GetLastName & " $" _
-                    & Format(StockList.Item(StockBestRanking(iCount)).SharePrice - StockList.Item(StockBestRanking(iCount)).LastPrice, "0.00") & vbNewLine
+                labLosers.Text = labLosers.Text & StockList.Item(LoserRanking(iCount)).GetFirstName & " " & StockList.Item(LoserRanking(iCount)).GetLastName & " $" _
+                    & Format(StockList.Item(LoserRanking(iCount)).SharePrice - StockList.Item(LoserRanking(iCount)).LastPrice, "0.00") & vbNewLine
             Else
                 iCount = 7
             End If

@@ -145,7 +145,7 @@ Public Class frmMenuBottom
         Dim y As Integer
         Dim i As Integer
         Dim st As String
-        Dim db As Integer
+        Dim iTemp As Integer
 
         TickerTimer.Enabled = False
         LastTickerID = 0
@@ -169,9 +169,9 @@ Public Class frmMenuBottom
                     st = sStocks(i)
                     sStocks(i) = sStocks(i + 1)
                     sStocks(i + 1) = st
-                    db = iIDs(i)
+                    iTemp = iIDs(i)
                     iIDs(i) = iIDs(i + 1)
-                    iIDs(i + 1) = db
+                    iIDs(i + 1) = iTemp
                 End If
             Next i
         Next x

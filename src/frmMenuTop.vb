@@ -332,10 +332,10 @@ Public Class frmMenuTop
         Dim dTempNum1 As Double
         Dim dTempNum2 As Double
         Dim dTempNum3 As Double
-        Dim dTotalTicks As Double
+        Dim dPlayingAV As Double
 
         Dim iTickerNum As Short
-        Dim iChoices(4) As Short
+        Dim iTicksPlayed(4) As Short
         Dim dTotalAV As Double
         Dim dMin() As Double
         Dim dAV() As Double
@@ -451,9 +451,9 @@ Public Class frmMenuTop
                 Else
                     dAV(J) = 0
                 End If
-                ' iChoices counts ticks played and dMin sums minutes. Both must reset here because
-                ' slots 1 to 4 are reused for players 5 to 8 and 9 to 10.
-                iChoices(J) = 0
+                ' dMin sums minutes. It and iTicksPlayed must reset here because slots 1 to 4 are
+                ' reused for players 5 to 8 and 9 to 10.
+                iTicksPlayed(J) = 0
                 dMin(J) = 0
             Next J
             ' Each team plays 20 ticks per group. On every tick each listed player sits out on a
@@ -461,11 +461,11 @@ Public Class frmMenuTop
             ' proportion to their AV. Example: AVs 20, 15, 10 and 5 with nobody sitting give 38.4,
             ' 28.8, 19.2 and 9.6 minutes.
             For K = 1 To 20  'iTicks
-                dTotalTicks = dTotalAV
+                dPlayingAV = dTotalAV
                 For J = 1 To 4
                     iTickerNum = CType(Rand(1, 1000), Short)
                     If iTickerNum <= 125 Then
-                        dTotalTicks = dTotalTicks - dAV(J)
+                        dPlayingAV = dPlayingAV - dAV(J)
                         iMinDist(J) = 0
                     Else
                         iMinDist(J) = dAV(J)
@@ -474,11 +474,11 @@ Public Class frmMenuTop
                 'distribute minutes
                 For J = 1 To 4
                     ' iMinDist is 0 for a player who sat out this tick or has no AV. The division
-                    ' therefore only runs for a playing player, whose AV is part of dTotalTicks. A
+                    ' therefore only runs for a playing player, whose AV is part of dPlayingAV. A
                     ' tick where everyone sits out adds nothing.
                     If iMinDist(J) > 0 Then
                         'Minutes available this player = (Minutes not played yet)*(This Player's minutes)/(Stat points remaining)
-                        dTempNum1 = ((iMinDist(J) / dTotalTicks) * 96)
+                        dTempNum1 = ((iMinDist(J) / dPlayingAV) * 96)
                         ' A share above 38 minutes is trimmed. Above 42 it becomes Rand(40, 42);
                         ' otherwise it becomes Rand(38, share rounded to Integer). It is never
                         ' more than 4.5 minutes per AV point. With the shares above, 38.4 becomes
@@ -497,7 +497,7 @@ Public Class frmMenuTop
                             dTempNum1 = dTempNum3
                         End If
                         dMin(J) = dMin(J) + dTempNum1
-                        iChoices(J) = iChoices(J) + 1
+                        iTicksPlayed(J) = iTicksPlayed(J) + 1
                     End If
                 Next J
             Next K  'K = 1 To iTicks
@@ -505,9 +505,9 @@ Public Class frmMenuTop
             ' tick played. Example: 38 minutes in 15 ticks plus 20 in 3 gives GP 18 and MIN 630 /
             ' 18 = 35. A player with no ticks keeps the GP and MIN of 0 set earlier.
             For J = 1 To 4
-                If TeamList.Item(I).GetPlayers(J) > 0 And iChoices(J) > 0 Then
-                    StockList.Item(TeamList.Item(I).GetPlayers(J)).SetGP(iChoices(J), 2)
-                    StockList.Item(TeamList.Item(I).GetPlayers(J)).SetMIN(dMin(J) / iChoices(J), 2)
+                If TeamList.Item(I).GetPlayers(J) > 0 And iTicksPlayed(J) > 0 Then
+                    StockList.Item(TeamList.Item(I).GetPlayers(J)).SetGP(iTicksPlayed(J), 2)
+                    StockList.Item(TeamList.Item(I).GetPlayers(J)).SetMIN(dMin(J) / iTicksPlayed(J), 2)
                 End If
             Next J
             'Players #5 - #8
@@ -530,15 +530,15 @@ Public Class frmMenuTop
                 Else
                     dAV(J - 4) = 0
                 End If
-                iChoices(J - 4) = 0
+                iTicksPlayed(J - 4) = 0
                 dMin(J - 4) = 0
             Next J
             For K = 1 To 20  'iTicks
-                dTotalTicks = dTotalAV
+                dPlayingAV = dTotalAV
                 For J = 1 To 4
                     iTickerNum = CType(Rand(1, 1000), Short)
                     If iTickerNum <= 125 Then
-                        dTotalTicks = dTotalTicks - dAV(J)
+                        dPlayingAV = dPlayingAV - dAV(J)
                         iMinDist(J) = 0
                     Else
                         iMinDist(J) = dAV(J)
@@ -548,7 +548,7 @@ Public Class frmMenuTop
                 For J = 1 To 4
                     If iMinDist(J) > 0 Then
                         'Minutes available this player = (Minutes not played yet)*(This Player's minutes)/(Stat points remaining)
-                        dTempNum1 = iMinDist(J) / dTotalTicks * 96
+                        dTempNum1 = iMinDist(J) / dPlayingAV * 96
                         If dTempNum1 > 38 Then
                             If dTempNum1 > 42 Then
                                 dTempNum3 = Rand(40, 42)
@@ -562,14 +562,14 @@ Public Class frmMenuTop
                             dTempNum1 = dTempNum3
                         End If
                         dMin(J) = dMin(J) + dTempNum1
-                        iChoices(J) = iChoices(J) + 1
+                        iTicksPlayed(J) = iTicksPlayed(J) + 1
                     End If
                 Next J
             Next K  'K = 1 To iTicks
             For J = 5 To 8
-                If TeamList.Item(I).GetPlayers(J) > 0 And iChoices(J - 4) > 0 Then
-                    StockList.Item(TeamList.Item(I).GetPlayers(J)).SetGP(iChoices(J - 4), 2)
-                    StockList.Item(TeamList.Item(I).GetPlayers(J)).SetMIN(dMin(J - 4) / iChoices(J - 4), 2)
+                If TeamList.Item(I).GetPlayers(J) > 0 And iTicksPlayed(J - 4) > 0 Then
+                    StockList.Item(TeamList.Item(I).GetPlayers(J)).SetGP(iTicksPlayed(J - 4), 2)
+                    StockList.Item(TeamList.Item(I).GetPlayers(J)).SetMIN(dMin(J - 4) / iTicksPlayed(J - 4), 2)
                 End If
             Next J
             'Players #9 - #10
@@ -590,15 +590,15 @@ Public Class frmMenuTop
                 Else
                     dAV(J - 8) = 0
                 End If
-                iChoices(J - 8) = 0
+                iTicksPlayed(J - 8) = 0
                 dMin(J - 8) = 0
             Next J  'J = 9 To 10
             For K = 1 To 20  'iTicks
-                dTotalTicks = dTotalAV
+                dPlayingAV = dTotalAV
                 For J = 1 To 2
                     iTickerNum = CType(Rand(1, 1000), Short)
                     If iTickerNum <= 125 Then
-                        dTotalTicks = dTotalTicks - dAV(J)
+                        dPlayingAV = dPlayingAV - dAV(J)
                         iMinDist(J) = 0
                     Else
                         iMinDist(J) = dAV(J)
@@ -611,7 +611,7 @@ Public Class frmMenuTop
                     ' with equal AV get 24 each.
                     If iMinDist(J) > 0 Then
                         'Minutes available this player = (Minutes not played yet)*(This Player's minutes)/(Stat points remaining)
-                        dTempNum1 = iMinDist(J) / dTotalTicks * 48
+                        dTempNum1 = iMinDist(J) / dPlayingAV * 48
                         If dTempNum1 > 38 Then
                             If dTempNum1 > 42 Then
                                 dTempNum3 = Rand(40, 42)
@@ -625,14 +625,14 @@ Public Class frmMenuTop
                             dTempNum1 = dTempNum3
                         End If
                         dMin(J) = dMin(J) + dTempNum1
-                        iChoices(J) = iChoices(J) + 1
+                        iTicksPlayed(J) = iTicksPlayed(J) + 1
                     End If
                 Next J  'J = 1 To 2
             Next K  'K = 1 To iTicks
             For J = 9 To 10
-                If TeamList.Item(I).GetPlayers(J) > 0 And iChoices(J - 8) > 0 Then
-                    StockList.Item(TeamList.Item(I).GetPlayers(J)).SetGP(iChoices(J - 8), 2)
-                    StockList.Item(TeamList.Item(I).GetPlayers(J)).SetMIN(dMin(J - 8) / iChoices(J - 8), 2)
+                If TeamList.Item(I).GetPlayers(J) > 0 And iTicksPlayed(J - 8) > 0 Then
+                    StockList.Item(TeamList.Item(I).GetPlayers(J)).SetGP(iTicksPlayed(J - 8), 2)
+                    StockList.Item(TeamList.Item(I).GetPlayers(J)).SetMIN(dMin(J - 8) / iTicksPlayed(J - 8), 2)
                 End If
             Next J  'J = 9 To 10
         Next I  'I = 1 To TeamList.Count()
@@ -1196,12 +1196,12 @@ Public Class frmMenuTop
     ''' list. lOwning and lSelling are indexed by StockID, so IDs must stay at or below 5000.
     ''' </summary>
     Private Sub ProcessMP()
-        Dim k As Short
+        Dim K As Short
         Dim iPrice As Double
         Dim lStockQuantity As Integer ' maximum size must be less than 2,147,483,648
         Dim iStockID As Integer
         Dim I As Short
-        Dim j As Short
+        Dim J As Short
         Dim L As Short
         Dim lOwning() As Integer 'how many shares are each player trying to buy
         Dim lSelling() As Integer ' percentage of each stock's requested shares that can be sold

@@ -161,10 +161,10 @@ Public Class frmTeams
     Private Sub cmbTeams_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTeams.SelectedIndexChanged
 
         'picture box's in league average colors
-        Dim LeagueAverage(8) As Double
-        Dim LeagueTip(8) As Double
+        Dim LeagueHigh(8) As Double
+        Dim LeagueLow(8) As Double
         For b As Short = 1 To 8
-            LeagueTip(b) = 2
+            LeagueLow(b) = 2
         Next
 
         If cmbTeams.SelectedIndex > 0 Then
@@ -191,23 +191,23 @@ Public Class frmTeams
 
                 Dim ThisWTeam As clsTeam = TeamList.Item(j)
 
-                If ThisWTeam.FG2 > LeagueAverage(1) Then LeagueAverage(1) = ThisWTeam.FG2
-                If ThisWTeam.FG3 > LeagueAverage(2) Then LeagueAverage(2) = ThisWTeam.FG3
-                If ThisWTeam.FT > LeagueAverage(3) Then LeagueAverage(3) = ThisWTeam.FT
-                If ThisWTeam.AST > LeagueAverage(4) Then LeagueAverage(4) = ThisWTeam.AST
-                If ThisWTeam.REB > LeagueAverage(5) Then LeagueAverage(5) = ThisWTeam.REB
-                If ThisWTeam.STL > LeagueAverage(6) Then LeagueAverage(6) = ThisWTeam.STL
-                If ThisWTeam.BLK > LeagueAverage(7) Then LeagueAverage(7) = ThisWTeam.BLK
-                If ThisWTeam.TOV > LeagueAverage(8) Then LeagueAverage(8) = ThisWTeam.TOV
+                If ThisWTeam.FG2 > LeagueHigh(1) Then LeagueHigh(1) = ThisWTeam.FG2
+                If ThisWTeam.FG3 > LeagueHigh(2) Then LeagueHigh(2) = ThisWTeam.FG3
+                If ThisWTeam.FT > LeagueHigh(3) Then LeagueHigh(3) = ThisWTeam.FT
+                If ThisWTeam.AST > LeagueHigh(4) Then LeagueHigh(4) = ThisWTeam.AST
+                If ThisWTeam.REB > LeagueHigh(5) Then LeagueHigh(5) = ThisWTeam.REB
+                If ThisWTeam.STL > LeagueHigh(6) Then LeagueHigh(6) = ThisWTeam.STL
+                If ThisWTeam.BLK > LeagueHigh(7) Then LeagueHigh(7) = ThisWTeam.BLK
+                If ThisWTeam.TOV > LeagueHigh(8) Then LeagueHigh(8) = ThisWTeam.TOV
 
-                If ThisWTeam.FG2 < LeagueTip(1) Then LeagueTip(1) = ThisWTeam.FG2
-                If ThisWTeam.FG3 < LeagueTip(2) Then LeagueTip(2) = ThisWTeam.FG3
-                If ThisWTeam.FT < LeagueTip(3) Then LeagueTip(3) = ThisWTeam.FT
-                If ThisWTeam.AST < LeagueTip(4) Then LeagueTip(4) = ThisWTeam.AST
-                If ThisWTeam.REB < LeagueTip(5) Then LeagueTip(5) = ThisWTeam.REB
-                If ThisWTeam.STL < LeagueTip(6) Then LeagueTip(6) = ThisWTeam.STL
-                If ThisWTeam.BLK < LeagueTip(7) Then LeagueTip(7) = ThisWTeam.BLK
-                If ThisWTeam.TOV < LeagueTip(8) Then LeagueTip(8) = ThisWTeam.TOV
+                If ThisWTeam.FG2 < LeagueLow(1) Then LeagueLow(1) = ThisWTeam.FG2
+                If ThisWTeam.FG3 < LeagueLow(2) Then LeagueLow(2) = ThisWTeam.FG3
+                If ThisWTeam.FT < LeagueLow(3) Then LeagueLow(3) = ThisWTeam.FT
+                If ThisWTeam.AST < LeagueLow(4) Then LeagueLow(4) = ThisWTeam.AST
+                If ThisWTeam.REB < LeagueLow(5) Then LeagueLow(5) = ThisWTeam.REB
+                If ThisWTeam.STL < LeagueLow(6) Then LeagueLow(6) = ThisWTeam.STL
+                If ThisWTeam.BLK < LeagueLow(7) Then LeagueLow(7) = ThisWTeam.BLK
+                If ThisWTeam.TOV < LeagueLow(8) Then LeagueLow(8) = ThisWTeam.TOV
 
                 ThisWTeam = Nothing
 
@@ -217,21 +217,21 @@ Public Class frmTeams
                 ' The floor sits 10% below the lowest value, so the weakest team still gets a
                 ' visible bar. Example: FG2 best 0.55, lowest 0.45, floor 0.405; a team at 0.50
                 ' gets (0.50-0.405)/(0.55-0.405)*200 = 131 pixels.
-                LeagueTip(k) = LeagueTip(k) * 0.9
+                LeagueLow(k) = LeagueLow(k) * 0.9
             Next k
 
             Dim ThisBarTeam As clsTeam = TeamList.Item(cmbTeams.SelectedIndex)
 
             ' Each bar is scaled so the league's highest value fills 200 pixels, the width the
             ' bars are given in the designer.
-            PictureBox1.Width = (((ThisBarTeam.FG2 - LeagueTip(1)) / (LeagueAverage(1) - LeagueTip(1))) * 200)
-            PictureBox2.Width = (((ThisBarTeam.FG3 - LeagueTip(2)) / (LeagueAverage(2) - LeagueTip(2))) * 200)
-            PictureBox3.Width = (((ThisBarTeam.FT - LeagueTip(3)) / (LeagueAverage(3) - LeagueTip(3))) * 200)
-            PictureBox4.Width = (((ThisBarTeam.AST - LeagueTip(4)) / (LeagueAverage(4) - LeagueTip(4))) * 200)
-            PictureBox5.Width = (((ThisBarTeam.REB - LeagueTip(5)) / (LeagueAverage(5) - LeagueTip(5))) * 200)
-            PictureBox6.Width = (((ThisBarTeam.STL - LeagueTip(6)) / (LeagueAverage(6) - LeagueTip(6))) * 200)
-            PictureBox7.Width = (((ThisBarTeam.BLK - LeagueTip(7)) / (LeagueAverage(7) - LeagueTip(7))) * 200)
-            PictureBox8.Width = (((ThisBarTeam.TOV - LeagueTip(8)) / (LeagueAverage(8) - LeagueTip(8))) * 200)
+            PictureBox1.Width = (((ThisBarTeam.FG2 - LeagueLow(1)) / (LeagueHigh(1) - LeagueLow(1))) * 200)
+            PictureBox2.Width = (((ThisBarTeam.FG3 - LeagueLow(2)) / (LeagueHigh(2) - LeagueLow(2))) * 200)
+            PictureBox3.Width = (((ThisBarTeam.FT - LeagueLow(3)) / (LeagueHigh(3) - LeagueLow(3))) * 200)
+            PictureBox4.Width = (((ThisBarTeam.AST - LeagueLow(4)) / (LeagueHigh(4) - LeagueLow(4))) * 200)
+            PictureBox5.Width = (((ThisBarTeam.REB - LeagueLow(5)) / (LeagueHigh(5) - LeagueLow(5))) * 200)
+            PictureBox6.Width = (((ThisBarTeam.STL - LeagueLow(6)) / (LeagueHigh(6) - LeagueLow(6))) * 200)
+            PictureBox7.Width = (((ThisBarTeam.BLK - LeagueLow(7)) / (LeagueHigh(7) - LeagueLow(7))) * 200)
+            PictureBox8.Width = (((ThisBarTeam.TOV - LeagueLow(8)) / (LeagueHigh(8) - LeagueLow(8))) * 200)
 
             ThisBarTeam = Nothing
 

@@ -81,7 +81,7 @@ Public Class frmTradeWindow
     Private Sub cmbStock_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbStock.SelectedIndexChanged
         Dim i As Int16
         Dim dPts As Double, dPtsLY As Double
-        Dim Story As clsStock
+        Dim ThisStock As clsStock
 
         If PlayerList.Item(UserLoaded).Cash > 1000 Then
             ' The "0,000.00" format forces four integer digits, so it is used only above 1000.
@@ -93,11 +93,11 @@ Public Class frmTradeWindow
 
         If Me.cmbStock.SelectedIndex > 0 Then
 
-            Story = StockList.Item(Me.cmbStock.SelectedValue)
+            ThisStock = StockList.Item(Me.cmbStock.SelectedValue)
 
-            If Story.SharePrice = Story.LastPrice Then
+            If ThisStock.SharePrice = ThisStock.LastPrice Then
                 Me.labStock.BackColor = Color.FromArgb(47, 47, 47)
-            ElseIf Story.SharePrice > Story.LastPrice Then
+            ElseIf ThisStock.SharePrice > ThisStock.LastPrice Then
                 Me.labStock.BackColor = Color.FromArgb(0, 182, 36)
             Else
                 Me.labStock.BackColor = Color.FromArgb(255, 0, 0)
@@ -105,42 +105,42 @@ Public Class frmTradeWindow
 
             Dim sChange As String
             ' For a price of 11 against a last price of 10, this shows "1.00 10.0%".
-            sChange = Format(Story.SharePrice - Story.LastPrice, "0.00") & " " & Format(((Story.SharePrice - Story.LastPrice) / Story.LastPrice * 100), "0.0") & "%"
+            sChange = Format(ThisStock.SharePrice - ThisStock.LastPrice, "0.00") & " " & Format(((ThisStock.SharePrice - ThisStock.LastPrice) / ThisStock.LastPrice * 100), "0.0") & "%"
 
-            Me.labStock.Text = Story.GetFirstName & " " & Story.GetLastName & " $" & Format(Story.SharePrice, "0.00") & " (" & sChange & ")"
+            Me.labStock.Text = ThisStock.GetFirstName & " " & ThisStock.GetLastName & " $" & Format(ThisStock.SharePrice, "0.00") & " (" & sChange & ")"
 
 
             ' Stock IDs 1 to TeamList.Count are team stocks, and anything higher is a player
             ' stock. LoadStocks names entries by the same split.
             If Me.cmbStock.SelectedValue > TeamList.Count Then
-                If Story.SharesOutstanding >= 1000 Then
+                If ThisStock.SharesOutstanding >= 1000 Then
                     ' A player's availability is a share of 10000 and a team's is a share of 1000.
                     ' The "00.0" format forces two integer digits, so 500 player shares show as
                     ' "500 (05.0%)".
-                    Me.labAvailable.Text = Format(Story.SharesOutstanding, "0,000") & " (" & Format(Story.SharesOutstanding / 10000 * 100, "00.0") & "%)"
+                    Me.labAvailable.Text = Format(ThisStock.SharesOutstanding, "0,000") & " (" & Format(ThisStock.SharesOutstanding / 10000 * 100, "00.0") & "%)"
                 Else
-                    Me.labAvailable.Text = Story.SharesOutstanding & " (" & Format(Story.SharesOutstanding / 10000 * 100, "00.0") & "%)"
+                    Me.labAvailable.Text = ThisStock.SharesOutstanding & " (" & Format(ThisStock.SharesOutstanding / 10000 * 100, "00.0") & "%)"
                 End If
 
-                Me.labExperience.Text = Story.Experience & " years"
+                Me.labExperience.Text = ThisStock.Experience & " years"
 
                 ' The star image is 90 px wide at a rating of 10, so a rating of 7 shows a 63 px
                 ' strip and hides the rest.
-                Me.imgStar.Width = ((90 * (GetStarRating(Story.StockID) / 10)))
+                Me.imgStar.Width = ((90 * (GetStarRating(ThisStock.StockID) / 10)))
             Else
-                If Story.SharesOutstanding >= 1000 Then
-                    Me.labAvailable.Text = Format(Story.SharesOutstanding, "0,000") & " (" & Format(Story.SharesOutstanding / 1000 * 100, "00.0") & "%)"
+                If ThisStock.SharesOutstanding >= 1000 Then
+                    Me.labAvailable.Text = Format(ThisStock.SharesOutstanding, "0,000") & " (" & Format(ThisStock.SharesOutstanding / 1000 * 100, "00.0") & "%)"
                 Else
-                    Me.labAvailable.Text = Story.SharesOutstanding & " (" & Format(Story.SharesOutstanding / 1000 * 100, "00.0") & "%)"
+                    Me.labAvailable.Text = ThisStock.SharesOutstanding & " (" & Format(ThisStock.SharesOutstanding / 1000 * 100, "00.0") & "%)"
                 End If
                 Me.labExperience.Text = "N/A"
 
                 Me.imgStar.Width = 0
             End If
 
-            If Story.TeamID > 0 Then
-                Me.labTeam.Text = UCase(TeamList.Item(Story.TeamID).GetCityName)
-                Me.labTeam.BackColor = Color.FromArgb(TeamList.Item(Story.TeamID).R, TeamList.Item(Story.TeamID).G, TeamList.Item(Story.TeamID).B)
+            If ThisStock.TeamID > 0 Then
+                Me.labTeam.Text = UCase(TeamList.Item(ThisStock.TeamID).GetCityName)
+                Me.labTeam.BackColor = Color.FromArgb(TeamList.Item(ThisStock.TeamID).R, TeamList.Item(ThisStock.TeamID).G, TeamList.Item(ThisStock.TeamID).B)
             Else
                 Me.labTeam.Text = "FREE AGENT"
                 Me.labTeam.BackColor = Color.FromArgb(47, 47, 47)
@@ -150,121 +150,121 @@ Public Class frmTradeWindow
             If Me.cmbStock.SelectedValue > TeamList.Count Then
 
                 'STATISTICS
-                Me.labStat1.Text = Story.GetGP(2)
-                Me.labStat12.Text = Story.GetGP(2) - Story.GetGP(3)
-                If Story.GetGP(2) > Story.GetGP(3) Then
+                Me.labStat1.Text = ThisStock.GetGP(2)
+                Me.labStat12.Text = ThisStock.GetGP(2) - ThisStock.GetGP(3)
+                If ThisStock.GetGP(2) > ThisStock.GetGP(3) Then
                     Me.labStat12.ForeColor = Color.FromArgb(0, 182, 36)
-                ElseIf Story.GetGP(3) > Story.GetGP(2) Then
+                ElseIf ThisStock.GetGP(3) > ThisStock.GetGP(2) Then
                     Me.labStat12.ForeColor = Color.FromArgb(255, 0, 0)
                 Else
                     Me.labStat12.ForeColor = Color.White
                 End If
 
-                Me.labStat2.Text = Format(Story.GetMIN(2), "0.0")
-                Me.labStat13.Text = Format(Story.GetMIN(2) - Story.GetMIN(3), "0.0")
-                If Story.GetMIN(2) > Story.GetMIN(3) Then
+                Me.labStat2.Text = Format(ThisStock.GetMIN(2), "0.0")
+                Me.labStat13.Text = Format(ThisStock.GetMIN(2) - ThisStock.GetMIN(3), "0.0")
+                If ThisStock.GetMIN(2) > ThisStock.GetMIN(3) Then
                     Me.labStat13.ForeColor = Color.FromArgb(0, 182, 36)
-                ElseIf Story.GetMIN(3) > Story.GetMIN(2) Then
+                ElseIf ThisStock.GetMIN(3) > ThisStock.GetMIN(2) Then
                     Me.labStat13.ForeColor = Color.FromArgb(255, 0, 0)
                 Else
                     Me.labStat13.ForeColor = Color.White
                 End If
 
-                Me.labStat3.Text = Format(Story.GetPTS(2), "0.0")
-                Me.labStat14.Text = Format(Story.GetPTS(2) - Story.GetPTS(3), "0.0")
-                If Story.GetPTS(2) > Story.GetPTS(3) Then
+                Me.labStat3.Text = Format(ThisStock.GetPTS(2), "0.0")
+                Me.labStat14.Text = Format(ThisStock.GetPTS(2) - ThisStock.GetPTS(3), "0.0")
+                If ThisStock.GetPTS(2) > ThisStock.GetPTS(3) Then
                     Me.labStat14.ForeColor = Color.FromArgb(0, 182, 36)
-                ElseIf Story.GetPTS(3) > Story.GetPTS(2) Then
+                ElseIf ThisStock.GetPTS(3) > ThisStock.GetPTS(2) Then
                     Me.labStat14.ForeColor = Color.FromArgb(255, 0, 0)
                 Else
                     Me.labStat14.ForeColor = Color.White
                 End If
 
-                Me.labStat4.Text = Format(Story.GetAST(2), "0.0")
-                Me.labStat15.Text = Format(Story.GetAST(2) - Story.GetAST(3), "0.0")
-                If Story.GetAST(2) > Story.GetAST(3) Then
+                Me.labStat4.Text = Format(ThisStock.GetAST(2), "0.0")
+                Me.labStat15.Text = Format(ThisStock.GetAST(2) - ThisStock.GetAST(3), "0.0")
+                If ThisStock.GetAST(2) > ThisStock.GetAST(3) Then
                     Me.labStat15.ForeColor = Color.FromArgb(0, 182, 36)
-                ElseIf Story.GetAST(3) > Story.GetAST(2) Then
+                ElseIf ThisStock.GetAST(3) > ThisStock.GetAST(2) Then
                     Me.labStat15.ForeColor = Color.FromArgb(255, 0, 0)
                 Else
                     Me.labStat15.ForeColor = Color.White
                 End If
 
-                Me.labStat5.Text = Format(Story.GetREB(2), "0.0")
-                Me.labStat16.Text = Format(Story.GetREB(2) - Story.GetREB(3), "0.0")
-                If Story.GetREB(2) > Story.GetREB(3) Then
+                Me.labStat5.Text = Format(ThisStock.GetREB(2), "0.0")
+                Me.labStat16.Text = Format(ThisStock.GetREB(2) - ThisStock.GetREB(3), "0.0")
+                If ThisStock.GetREB(2) > ThisStock.GetREB(3) Then
                     Me.labStat16.ForeColor = Color.FromArgb(0, 182, 36)
-                ElseIf Story.GetREB(3) > Story.GetREB(2) Then
+                ElseIf ThisStock.GetREB(3) > ThisStock.GetREB(2) Then
                     Me.labStat16.ForeColor = Color.FromArgb(255, 0, 0)
                 Else
                     Me.labStat16.ForeColor = Color.White
                 End If
 
-                Me.labStat6.Text = Format(Story.GetSTL(2), "0.00")
-                Me.labStat17.Text = Format(Story.GetSTL(2) - Story.GetSTL(3), "0.00")
-                If Story.GetSTL(2) > Story.GetSTL(3) Then
+                Me.labStat6.Text = Format(ThisStock.GetSTL(2), "0.00")
+                Me.labStat17.Text = Format(ThisStock.GetSTL(2) - ThisStock.GetSTL(3), "0.00")
+                If ThisStock.GetSTL(2) > ThisStock.GetSTL(3) Then
                     Me.labStat17.ForeColor = Color.FromArgb(0, 182, 36)
-                ElseIf Story.GetSTL(3) > Story.GetSTL(2) Then
+                ElseIf ThisStock.GetSTL(3) > ThisStock.GetSTL(2) Then
                     Me.labStat17.ForeColor = Color.FromArgb(255, 0, 0)
                 Else
                     Me.labStat17.ForeColor = Color.White
                 End If
 
-                Me.labStat7.Text = Format(Story.GetBLK(2), "0.00")
-                Me.labStat18.Text = Format(Story.GetBLK(2) - Story.GetBLK(3), "0.00")
-                If Story.GetBLK(2) > Story.GetBLK(3) Then
+                Me.labStat7.Text = Format(ThisStock.GetBLK(2), "0.00")
+                Me.labStat18.Text = Format(ThisStock.GetBLK(2) - ThisStock.GetBLK(3), "0.00")
+                If ThisStock.GetBLK(2) > ThisStock.GetBLK(3) Then
                     Me.labStat18.ForeColor = Color.FromArgb(0, 182, 36)
-                ElseIf Story.GetBLK(3) > Story.GetBLK(2) Then
+                ElseIf ThisStock.GetBLK(3) > ThisStock.GetBLK(2) Then
                     Me.labStat18.ForeColor = Color.FromArgb(255, 0, 0)
                 Else
                     Me.labStat18.ForeColor = Color.White
                 End If
 
-                Me.labStat8.Text = Format(Story.GetTOV(2), "0.0")
-                Me.labStat19.Text = Format(Story.GetTOV(2) - Story.GetTOV(3), "0.0")
+                Me.labStat8.Text = Format(ThisStock.GetTOV(2), "0.0")
+                Me.labStat19.Text = Format(ThisStock.GetTOV(2) - ThisStock.GetTOV(3), "0.0")
                 ' For turnovers, lower is better, so the comparisons are reversed here.
-                If Story.GetTOV(2) < Story.GetTOV(3) Then
+                If ThisStock.GetTOV(2) < ThisStock.GetTOV(3) Then
                     Me.labStat19.ForeColor = Color.FromArgb(0, 182, 36)
-                ElseIf Story.GetTOV(3) < Story.GetTOV(2) Then
+                ElseIf ThisStock.GetTOV(3) < ThisStock.GetTOV(2) Then
                     Me.labStat19.ForeColor = Color.FromArgb(255, 0, 0)
                 Else
                     Me.labStat19.ForeColor = Color.White
                 End If
 
-                Me.labStat9.Text = Format(Story.GetFG2M(2), "0.0") & "-" & Format(Story.GetFG2A(2), "0.0") & " " & Format(Story.GetFG2M(2) / Story.GetFG2A(2) * 100, "0.0") & "%"
+                Me.labStat9.Text = Format(ThisStock.GetFG2M(2), "0.0") & "-" & Format(ThisStock.GetFG2A(2), "0.0") & " " & Format(ThisStock.GetFG2M(2) / ThisStock.GetFG2A(2) * 100, "0.0") & "%"
                 ' The shooting rows show the change in percentage points. For example, 5-10 this
                 ' season (50%) against 4-10 last season (40%) gives "10.0".
-                Me.labStat20.Text = Format(Story.GetFG2M(2) / Story.GetFG2A(2) * 100 - Story.GetFG2M(3) / Story.GetFG2A(3) * 100, "0.0")
-                If (Story.GetFG2M(2) / Story.GetFG2A(2)) > (Story.GetFG2M(3) / Story.GetFG2A(3)) Then
+                Me.labStat20.Text = Format(ThisStock.GetFG2M(2) / ThisStock.GetFG2A(2) * 100 - ThisStock.GetFG2M(3) / ThisStock.GetFG2A(3) * 100, "0.0")
+                If (ThisStock.GetFG2M(2) / ThisStock.GetFG2A(2)) > (ThisStock.GetFG2M(3) / ThisStock.GetFG2A(3)) Then
                     Me.labStat20.ForeColor = Color.FromArgb(0, 182, 36)
-                ElseIf (Story.GetFG2M(2) / Story.GetFG2A(2)) < (Story.GetFG2M(3) / Story.GetFG2A(3)) Then
+                ElseIf (ThisStock.GetFG2M(2) / ThisStock.GetFG2A(2)) < (ThisStock.GetFG2M(3) / ThisStock.GetFG2A(3)) Then
                     Me.labStat20.ForeColor = Color.FromArgb(255, 0, 0)
                 Else
                     Me.labStat20.ForeColor = Color.White
                 End If
 
-                Me.labStat10.Text = Format(Story.GetFG3M(2), "0.0") & "-" & Format(Story.GetFG3A(2), "0.0") & " " & Format(Story.GetFG3M(2) / Story.GetFG3A(2) * 100, "0.0") & "%"
-                Me.labStat21.Text = Format(Story.GetFG3M(2) / Story.GetFG3A(2) * 100 - Story.GetFG3M(3) / Story.GetFG3A(3) * 100, "0.0")
-                If (Story.GetFG3M(2) / Story.GetFG3A(2)) > (Story.GetFG3M(3) / Story.GetFG3A(3)) Then
+                Me.labStat10.Text = Format(ThisStock.GetFG3M(2), "0.0") & "-" & Format(ThisStock.GetFG3A(2), "0.0") & " " & Format(ThisStock.GetFG3M(2) / ThisStock.GetFG3A(2) * 100, "0.0") & "%"
+                Me.labStat21.Text = Format(ThisStock.GetFG3M(2) / ThisStock.GetFG3A(2) * 100 - ThisStock.GetFG3M(3) / ThisStock.GetFG3A(3) * 100, "0.0")
+                If (ThisStock.GetFG3M(2) / ThisStock.GetFG3A(2)) > (ThisStock.GetFG3M(3) / ThisStock.GetFG3A(3)) Then
                     Me.labStat21.ForeColor = Color.FromArgb(0, 182, 36)
-                ElseIf (Story.GetFG3M(2) / Story.GetFG3A(2)) < (Story.GetFG3M(3) / Story.GetFG3A(3)) Then
+                ElseIf (ThisStock.GetFG3M(2) / ThisStock.GetFG3A(2)) < (ThisStock.GetFG3M(3) / ThisStock.GetFG3A(3)) Then
                     Me.labStat21.ForeColor = Color.FromArgb(255, 0, 0)
                 Else
                     Me.labStat21.ForeColor = Color.White
                 End If
 
-                Me.labStat11.Text = Format(Story.GetFTM(2), "0.0") & "-" & Format(Story.GetFTA(2), "0.0") & " " & Format(Story.GetFTM(2) / Story.GetFTA(2) * 100, "0.0") & "%"
-                Me.labStat22.Text = Format(Story.GetFTM(2) / Story.GetFTA(2) * 100 - Story.GetFTM(3) / Story.GetFTA(3) * 100, "0.0")
-                If (Story.GetFTM(2) / Story.GetFTA(2)) > (Story.GetFTM(3) / Story.GetFTA(3)) Then
+                Me.labStat11.Text = Format(ThisStock.GetFTM(2), "0.0") & "-" & Format(ThisStock.GetFTA(2), "0.0") & " " & Format(ThisStock.GetFTM(2) / ThisStock.GetFTA(2) * 100, "0.0") & "%"
+                Me.labStat22.Text = Format(ThisStock.GetFTM(2) / ThisStock.GetFTA(2) * 100 - ThisStock.GetFTM(3) / ThisStock.GetFTA(3) * 100, "0.0")
+                If (ThisStock.GetFTM(2) / ThisStock.GetFTA(2)) > (ThisStock.GetFTM(3) / ThisStock.GetFTA(3)) Then
                     Me.labStat22.ForeColor = Color.FromArgb(0, 182, 36)
-                ElseIf (Story.GetFTM(2) / Story.GetFTA(2)) < (Story.GetFTM(3) / Story.GetFTA(3)) Then
+                ElseIf (ThisStock.GetFTM(2) / ThisStock.GetFTA(2)) < (ThisStock.GetFTM(3) / ThisStock.GetFTA(3)) Then
                     Me.labStat22.ForeColor = Color.FromArgb(255, 0, 0)
                 Else
                     Me.labStat22.ForeColor = Color.White
                 End If
 
-                dPts = GetScore(Story.StockID, 2)
-                dPtsLY = GetScore(Story.StockID, 3)
+                dPts = GetScore(ThisStock.StockID, 2)
+                dPtsLY = GetScore(ThisStock.StockID, 3)
 
                 If dPts > 1000 Then
                     Me.labStat23.Text = Format(dPts, "0,000.0")
@@ -313,8 +313,8 @@ Public Class frmTradeWindow
                 Me.labStat22.Text = ""
 
                 ' Team stocks have no box-score rows, so only the index score pair is shown.
-                dPts = GetIndexScore(CShort(Story.StockID), 2)
-                dPtsLY = GetIndexScore(CShort(Story.StockID), 3)
+                dPts = GetIndexScore(CShort(ThisStock.StockID), 2)
+                dPtsLY = GetIndexScore(CShort(ThisStock.StockID), 3)
 
                 If dPts > 1000 Then
                     Me.labStat23.Text = Format(dPts, "0,000.0")
@@ -339,26 +339,26 @@ Public Class frmTradeWindow
 
             ' Cash must strictly exceed the share price for Buy to appear. The default quantity is
             ' 100, or as many whole shares as cash allows: cash 450 at price 10 gives 45.
-            If PlayerList.Item(UserLoaded).Cash > Story.SharePrice Then
+            If PlayerList.Item(UserLoaded).Cash > ThisStock.SharePrice Then
                 Me.butOpen.Visible = True
-                If PlayerList.Item(UserLoaded).Cash > (Story.SharePrice * 100) Then
+                If PlayerList.Item(UserLoaded).Cash > (ThisStock.SharePrice * 100) Then
                     Me.txtShares.Text = 100
                 Else
-                    Me.txtShares.Text = Int(PlayerList.Item(UserLoaded).Cash / Story.SharePrice)
+                    Me.txtShares.Text = Int(PlayerList.Item(UserLoaded).Cash / ThisStock.SharePrice)
                 End If
             Else
                 Me.butOpen.Visible = False
                 Me.txtShares.Text = 0
             End If
 
-            If (Val(Me.txtShares.Text) * Story.SharePrice) > 1000 Then
-                Me.labShareCost.Text = "$" & Format((Val(Me.txtShares.Text) * Story.SharePrice), "0,000.00")
+            If (Val(Me.txtShares.Text) * ThisStock.SharePrice) > 1000 Then
+                Me.labShareCost.Text = "$" & Format((Val(Me.txtShares.Text) * ThisStock.SharePrice), "0,000.00")
             Else
-                Me.labShareCost.Text = "$" & Format((Val(Me.txtShares.Text) * Story.SharePrice), "0.00")
+                Me.labShareCost.Text = "$" & Format((Val(Me.txtShares.Text) * ThisStock.SharePrice), "0.00")
             End If
 
-            Call frmBottom.UpdateBottom(Story.StockID)
-            Story = Nothing
+            Call frmBottom.UpdateBottom(ThisStock.StockID)
+            ThisStock = Nothing
 
             ' If the stock is held, the quantity is replaced with the full holding so that selling
             ' defaults to everything. Each write to txtShares fires TextChanged, which recomputes
@@ -538,14 +538,14 @@ Public Class frmTradeWindow
         PlayNonLoopSound(True, BEEP_SOUND)
 
         Dim i As Int16, dCost As Double, sAction As String
-        Dim Buyer As clsPlayer, tTrans As clsTransaction, iSlot As Int16
+        Dim Seller As clsPlayer, tTrans As clsTransaction, iSlot As Int16
 
-        Buyer = PlayerList.Item(UserLoaded)
+        Seller = PlayerList.Item(UserLoaded)
         dCost = (Val(Me.txtShares.Text) * StockList.Item(Me.cmbStock.SelectedValue).SharePrice)
 
         ''FIND SLOT
         For i = 1 To 500
-            If Buyer.GetStocksHeld(i) = Me.cmbStock.SelectedValue Then
+            If Seller.GetStocksHeld(i) = Me.cmbStock.SelectedValue Then
                 iSlot = i
                 ' Setting the counter to 500 ends the loop, because Next then moves it to 501.
                 ' This only works while the upper bound stays 500; the other slot loops in this
@@ -555,36 +555,36 @@ Public Class frmTradeWindow
         Next
 
         ' When no slot holds this stock, iSlot stays 0 and slot 0 is what gets read.
-        If Val(Me.txtShares.Text) > Buyer.GetStockAmount(iSlot) Or Val(Me.txtShares.Text) < 0 Then
+        If Val(Me.txtShares.Text) > Seller.GetStockAmount(iSlot) Or Val(Me.txtShares.Text) < 0 Then
             MsgBox("You do not have this many shares to sell")
         Else
             ''UPDATE PLAYER CASH
-            Buyer.Cash = Buyer.Cash + dCost
+            Seller.Cash = Seller.Cash + dCost
 
             ''ADD TO SHARES
-            If Val(Me.txtShares.Text) < Buyer.GetStockAmount(iSlot) Then
-                Buyer.SetStockAmount(Buyer.GetStockAmount(iSlot) - Val(Me.txtShares.Text), iSlot)
+            If Val(Me.txtShares.Text) < Seller.GetStockAmount(iSlot) Then
+                Seller.SetStockAmount(Seller.GetStockAmount(iSlot) - Val(Me.txtShares.Text), iSlot)
                 ' On a partial sale, cost basis drops by the sale value at the current price. For
                 ' example, 100 shares bought for 1000 and 50 sold at 12 leave a basis of 400.
-                Buyer.SetStockCost(Buyer.GetStockCost(iSlot) - dCost, iSlot)
+                Seller.SetStockCost(Seller.GetStockCost(iSlot) - dCost, iSlot)
             Else
-                ''REMOVE ALL SHARES - RECALIBRATE Buyer.cHOLDINGS
-                Buyer.SetStockAmount(0, iSlot)
-                Buyer.SetStockCost(0, iSlot)
+                ''REMOVE ALL SHARES - RECALIBRATE Seller.cHOLDINGS
+                Seller.SetStockAmount(0, iSlot)
+                Seller.SetStockCost(0, iSlot)
                 ' Selling out a holding shifts every later slot down by one so held stocks stay
                 ' packed from slot 1. The buy loop takes the first empty slot it reaches, so a gap
                 ' before an existing holding of the same stock would open a second slot for it.
                 For i = iSlot To 499
-                    Buyer.SetStocksHeld(Buyer.GetStocksHeld(i + 1), i)
-                    Buyer.SetStockAmount(Buyer.GetStockAmount(i + 1), i)
-                    Buyer.SetStockCost(Buyer.GetStockCost(i + 1), i)
+                    Seller.SetStocksHeld(Seller.GetStocksHeld(i + 1), i)
+                    Seller.SetStockAmount(Seller.GetStockAmount(i + 1), i)
+                    Seller.SetStockCost(Seller.GetStockCost(i + 1), i)
 
                 Next
                 ' After the shift, slot 500 still holds a copy of what was already moved into slot
                 ' 499, so it is cleared here.
-                Buyer.SetStocksHeld(0, 500)
-                Buyer.SetStockAmount(0, 500)
-                Buyer.SetStockCost(0, 500)
+                Seller.SetStocksHeld(0, 500)
+                Seller.SetStockAmount(0, 500)
+                Seller.SetStockCost(0, 500)
             End If
 
             ''ADD SHARES OUTSTANDING
@@ -593,10 +593,10 @@ Public Class frmTradeWindow
             ''Multiplayer Game - Add this transaction to Player's MPStock List
             If GameInfo.IsMP = True Then
                 For i = 1 To 500
-                    If Buyer.GetMPStockID(i) = 0 Then
-                        Call Buyer.SetMPStockID(Me.cmbStock.SelectedValue, i)
+                    If Seller.GetMPStockID(i) = 0 Then
+                        Call Seller.SetMPStockID(Me.cmbStock.SelectedValue, i)
                         ' The negative amount marks this MP entry as a sale.
-                        Call Buyer.SetMPStockAmount(Val(Me.txtShares.Text) * -1, i)
+                        Call Seller.SetMPStockAmount(Val(Me.txtShares.Text) * -1, i)
 
                         i = 500
                     End If
@@ -634,7 +634,7 @@ Public Class frmTradeWindow
 
         End If
 
-        Buyer = Nothing
+        Seller = Nothing
     End Sub
     ''' <summary>
     ''' This button is visible only on the narrow layout SizeForm sets up, and it only hides the

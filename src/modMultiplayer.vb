@@ -57,11 +57,11 @@ Module modMultiplayer
 
     End Sub
 
-    Public Sub ReadMPBinary(ByVal iTeamId As Short)
+    Public Sub ReadMPBinary(ByVal iPlayerID As Short)
         Dim i As Short
         Dim TransactionFile As New Transactions_Type, FileName As String, pathname As String
         Dim bPass As Boolean
-        Dim sPlayerName As String = PlayerList.Item(iTeamId).GetUserName
+        Dim sPlayerName As String = PlayerList.Item(iPlayerID).GetUserName
 
         pathname = My.Application.Info.DirectoryPath + "\Multiplayer\" + GameInfo.GetSaveName + "\" + sPlayerName + ".smx"
         FileName = Dir(pathname)

@@ -5,12 +5,12 @@ Module modNewsGen
     ''' </summary>
     Public Sub MakeNews()
         Dim iRoll As Short
-        Dim iTeam As Short
+        Dim iFirstPlayer As Short
         Dim i As Short
         'game story chance - chance is based on star rating of the player, higher rated players listed more
         'players with large hot/cold streaks more likely to get stories as well
-        iTeam = TeamList.Count + 1
-        For i = iTeam To StockList.Count
+        iFirstPlayer = TeamList.Count + 1
+        For i = iFirstPlayer To StockList.Count
             If StockList.Item(i).Trading = True Then
                 'do we get a story on this stock?
                 iRoll = Rand(1, 100)
@@ -38,7 +38,7 @@ Module modNewsGen
     Private Sub PrintStory(ByVal iStock As Integer)
         Dim DB As DAO.Database
         Dim iRoll As Short
-        Dim iText As String = ""
+        Dim sText As String = ""
         Dim iShares As Integer
         Dim iBoon As Short
         Dim i As Short
@@ -63,27 +63,27 @@ Module modNewsGen
                     ' up and a hot one is talked down.
                     If .Streak < 0 Then
                         If iBoon = 1 Then
-                            iText = "Reports state that " & .GetFirstName & " " & .GetLastName & " has been looking much better lately and could be getting ready to go on a nice run of production."
+                            sText = "Reports state that " & .GetFirstName & " " & .GetLastName & " has been looking much better lately and could be getting ready to go on a nice run of production."
                         ElseIf iBoon = 2 Then
-                            iText = .GetFirstName & " " & .GetLastName & " says that he is feeling much better recently and is ready to start producing some big numbers."
+                            sText = .GetFirstName & " " & .GetLastName & " says that he is feeling much better recently and is ready to start producing some big numbers."
                         ElseIf iBoon = 3 Then
-                            iText = "Team sources say " & .GetFirstName & " " & .GetLastName & " has really been putting in some practice time lately and they expect big things from him."
+                            sText = "Team sources say " & .GetFirstName & " " & .GetLastName & " has really been putting in some practice time lately and they expect big things from him."
                         ElseIf iBoon = 4 Then
-                            iText = "Reports are that " & .GetFirstName & " " & .GetLastName & " has rededicated himself and expectations are very high for him now."
+                            sText = "Reports are that " & .GetFirstName & " " & .GetLastName & " has rededicated himself and expectations are very high for him now."
                         ElseIf iBoon = 5 Then
-                            iText = .GetFirstName & " " & .GetLastName & " is one of the players most liked from a production standpoint right now. He could be a good buy."
+                            sText = .GetFirstName & " " & .GetLastName & " is one of the players most liked from a production standpoint right now. He could be a good buy."
                         End If
                     ElseIf .Streak > 0 Then
                         If iBoon = 1 Then
-                            iText = "There have been numerous poor reports about " & .GetFirstName & " " & .GetLastName & " lately and the smart money thinks he's in for some struggles."
+                            sText = "There have been numerous poor reports about " & .GetFirstName & " " & .GetLastName & " lately and the smart money thinks he's in for some struggles."
                         ElseIf iBoon = 2 Then
-                            iText = "The majority of reports seem to be down on " & .GetFirstName & " " & .GetLastName & " right now. Experts seem to expect a drop off in production."
+                            sText = "The majority of reports seem to be down on " & .GetFirstName & " " & .GetLastName & " right now. Experts seem to expect a drop off in production."
                         ElseIf iBoon = 3 Then
-                            iText = .GetFirstName & " " & .GetLastName & " has been a name recently that has surfaced with some potential struggles on the horizon."
+                            sText = .GetFirstName & " " & .GetLastName & " has been a name recently that has surfaced with some potential struggles on the horizon."
                         ElseIf iBoon = 4 Then
-                            iText = "A team source says " & .GetFirstName & " " & .GetLastName & " has not been putting in much work lately and wouldn't be surprised to see a drop in production from him."
+                            sText = "A team source says " & .GetFirstName & " " & .GetLastName & " has not been putting in much work lately and wouldn't be surprised to see a drop in production from him."
                         ElseIf iBoon = 5 Then
-                            iText = "Recent reports are not optimistic about " & .GetFirstName & " " & .GetLastName & ". The majority of reports seem to indicate he's experiencing a drop in play and production."
+                            sText = "Recent reports are not optimistic about " & .GetFirstName & " " & .GetLastName & ". The majority of reports seem to indicate he's experiencing a drop in play and production."
                         End If
 
                     End If
@@ -94,28 +94,28 @@ Module modNewsGen
                         ' A failed roll gives a continuation story: upbeat wording for a hot
                         ' streak here, downbeat for a cold one below.
                         If iBoon = 1 Then
-                            iText = "Reports state that " & .GetFirstName & " " & .GetLastName & " has been looking much better lately and could be getting ready to go on a nice run of production"
+                            sText = "Reports state that " & .GetFirstName & " " & .GetLastName & " has been looking much better lately and could be getting ready to go on a nice run of production"
                         ElseIf iBoon = 2 Then
-                            iText = .GetFirstName & " " & .GetLastName & " says that he is feeling much better recently and is ready to start producing some big numbers"
+                            sText = .GetFirstName & " " & .GetLastName & " says that he is feeling much better recently and is ready to start producing some big numbers"
                         ElseIf iBoon = 3 Then
-                            iText = "Team sources say " & .GetFirstName & " " & .GetLastName & " has really been putting in some practice time lately and they expect big things from him"
+                            sText = "Team sources say " & .GetFirstName & " " & .GetLastName & " has really been putting in some practice time lately and they expect big things from him"
                         ElseIf iBoon = 4 Then
-                            iText = "Reports are that " & .GetFirstName & " " & .GetLastName & " has rededicated himself and expectations are very high for him now"
+                            sText = "Reports are that " & .GetFirstName & " " & .GetLastName & " has rededicated himself and expectations are very high for him now"
                         ElseIf iBoon = 5 Then
-                            iText = .GetFirstName & " " & .GetLastName & " is one of the players most liked from a production standpoint right now. He could be a good buy"
+                            sText = .GetFirstName & " " & .GetLastName & " is one of the players most liked from a production standpoint right now. He could be a good buy"
                         End If
 
                     ElseIf .Streak < 0 Then
                         If iBoon = 1 Then
-                            iText = "There have been numerous poor reports about " & .GetFirstName & " " & .GetLastName & " lately and the smart money thinks he's in for some struggles."
+                            sText = "There have been numerous poor reports about " & .GetFirstName & " " & .GetLastName & " lately and the smart money thinks he's in for some struggles."
                         ElseIf iBoon = 2 Then
-                            iText = "The majority of reports seem to be down on " & .GetFirstName & " " & .GetLastName & " right now. Experts seem to expect a drop off in production."
+                            sText = "The majority of reports seem to be down on " & .GetFirstName & " " & .GetLastName & " right now. Experts seem to expect a drop off in production."
                         ElseIf iBoon = 3 Then
-                            iText = .GetFirstName & " " & .GetLastName & " has been a name recently that has surfaced with some potential struggles on the horizon."
+                            sText = .GetFirstName & " " & .GetLastName & " has been a name recently that has surfaced with some potential struggles on the horizon."
                         ElseIf iBoon = 4 Then
-                            iText = "A team source says " & .GetFirstName & " " & .GetLastName & " has not been putting in much work lately and wouldn't be surprised to see a drop in production from him."
+                            sText = "A team source says " & .GetFirstName & " " & .GetLastName & " has not been putting in much work lately and wouldn't be surprised to see a drop in production from him."
                         ElseIf iBoon = 5 Then
-                            iText = "Recent reports are not optimistic about " & .GetFirstName & " " & .GetLastName & ". The majority of reports seem to indicate he's experiencing a drop in play and production."
+                            sText = "Recent reports are not optimistic about " & .GetFirstName & " " & .GetLastName & ". The majority of reports seem to indicate he's experiencing a drop in play and production."
                         End If
 
                     End If
@@ -126,15 +126,15 @@ Module modNewsGen
             ElseIf .Streak = 0 Then
                 'set text to no hot/cold streak
                 If iBoon = 1 Then
-                    iText = .GetFirstName & " " & .GetLastName & " has been pretty inconsistent lately and seems to be unable to maintain any sort of streak hot or cold."
+                    sText = .GetFirstName & " " & .GetLastName & " has been pretty inconsistent lately and seems to be unable to maintain any sort of streak hot or cold."
                 ElseIf iBoon = 2 Then
-                    iText = "The only thing that can be said recently for " & .GetFirstName & " " & .GetLastName & "'s play is that it has been highly inconsistent."
+                    sText = "The only thing that can be said recently for " & .GetFirstName & " " & .GetLastName & "'s play is that it has been highly inconsistent."
                 ElseIf iBoon = 3 Then
-                    iText = "Reports are struggling to peg " & .GetFirstName & " " & .GetLastName & " recently. He has been up and down and it has been very difficult to see a trend in his production."
+                    sText = "Reports are struggling to peg " & .GetFirstName & " " & .GetLastName & " recently. He has been up and down and it has been very difficult to see a trend in his production."
                 ElseIf iBoon = 4 Then
-                    iText = "Team sources can't seem to come to a consensus recently about " & .GetFirstName & " " & .GetLastName & ". It is anyone's guess where he goes from here."
+                    sText = "Team sources can't seem to come to a consensus recently about " & .GetFirstName & " " & .GetLastName & ". It is anyone's guess where he goes from here."
                 ElseIf iBoon = 5 Then
-                    iText = "Conflicting reports have surfaced regarding " & .GetFirstName & " " & .GetLastName & ". Nobody can seem to get a handle on where his production is going from here."
+                    sText = "Conflicting reports have surfaced regarding " & .GetFirstName & " " & .GetLastName & ". Nobody can seem to get a handle on where his production is going from here."
                 End If
 
             Else
@@ -152,29 +152,29 @@ Module modNewsGen
                             ' Streaks of -1 and -2 land here; -3 to -8 get the rebound wording
                             ' below.
                             If iBoon = 1 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has really struggled as of late and the bad news is that experts don't feel he's going to turn it around anytime soon."
+                                sText = .GetFirstName & " " & .GetLastName & " has really struggled as of late and the bad news is that experts don't feel he's going to turn it around anytime soon."
                             ElseIf iBoon = 2 Then
-                                iText = "The struggles continue for " & .GetFirstName & " " & .GetLastName & " as people grow frustrated that he's not producing up to his potential."
+                                sText = "The struggles continue for " & .GetFirstName & " " & .GetLastName & " as people grow frustrated that he's not producing up to his potential."
                             ElseIf iBoon = 3 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has had a rough go of things recently and doesn't seem to be any closer to ending his lackluster play."
+                                sText = .GetFirstName & " " & .GetLastName & " has had a rough go of things recently and doesn't seem to be any closer to ending his lackluster play."
                             ElseIf iBoon = 4 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has definitely not been living up to his ability lately and reporters seem to see no light at the end of the tunnel."
+                                sText = .GetFirstName & " " & .GetLastName & " has definitely not been living up to his ability lately and reporters seem to see no light at the end of the tunnel."
                             ElseIf iBoon = 5 Then
-                                iText = "Investors continue to grow weary of " & .GetFirstName & " " & .GetLastName & ". His production levels have not been up to par and they don't seem to be improving in the near future either."
+                                sText = "Investors continue to grow weary of " & .GetFirstName & " " & .GetLastName & ". His production levels have not been up to par and they don't seem to be improving in the near future either."
                             End If
 
                         Else
                             'positive expected return story
                             If iBoon = 1 Then
-                                iText = "Despite the recent struggles of " & .GetFirstName & " " & .GetLastName & " team sources remain confident he will snap out of it any day now."
+                                sText = "Despite the recent struggles of " & .GetFirstName & " " & .GetLastName & " team sources remain confident he will snap out of it any day now."
                             ElseIf iBoon = 2 Then
-                                iText = .GetFirstName & " " & .GetLastName & " is remaining positive and is certain that his production will increase to where it should be very soon."
+                                sText = .GetFirstName & " " & .GetLastName & " is remaining positive and is certain that his production will increase to where it should be very soon."
                             ElseIf iBoon = 3 Then
-                                iText = "Investors remain hopeful that " & .GetFirstName & " " & .GetLastName & " will right the ship shortly and begin returning the production levels they have come to expect from him."
+                                sText = "Investors remain hopeful that " & .GetFirstName & " " & .GetLastName & " will right the ship shortly and begin returning the production levels they have come to expect from him."
                             ElseIf iBoon = 4 Then
-                                iText = "While " & .GetFirstName & " " & .GetLastName & " has not been living up to his ability lately reporters have mentioned he is looking better and should be able to work his way out of this funk shortly."
+                                sText = "While " & .GetFirstName & " " & .GetLastName & " has not been living up to his ability lately reporters have mentioned he is looking better and should be able to work his way out of this funk shortly."
                             ElseIf iBoon = 5 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has been a bit of a disappointment recently but all signs point to him breaking out sooner rather than later."
+                                sText = .GetFirstName & " " & .GetLastName & " has been a bit of a disappointment recently but all signs point to him breaking out sooner rather than later."
                             End If
 
                         End If
@@ -184,29 +184,29 @@ Module modNewsGen
                         'streak is 2 or less, else expecting a return
                         If .Streak <= 2 Then
                             If iBoon = 1 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has been on a very nice run lately and by all reports is showing no sign of slowing down."
+                                sText = .GetFirstName & " " & .GetLastName & " has been on a very nice run lately and by all reports is showing no sign of slowing down."
                             ElseIf iBoon = 2 Then
-                                iText = .GetFirstName & " " & .GetLastName & " remains one of the recommended favorites. He's playing well and should do so for the forseeable future."
+                                sText = .GetFirstName & " " & .GetLastName & " remains one of the recommended favorites. He's playing well and should do so for the forseeable future."
                             ElseIf iBoon = 3 Then
-                                iText = "Investors have been pleased with " & .GetFirstName & " " & .GetLastName & "'s production and the experts feel he's going to be able to keep this up for quite some time."
+                                sText = "Investors have been pleased with " & .GetFirstName & " " & .GetLastName & "'s production and the experts feel he's going to be able to keep this up for quite some time."
                             ElseIf iBoon = 4 Then
-                                iText = "Reports are glowing about " & .GetFirstName & " " & .GetLastName & ". Reporters say he's exceeding expectations and they feel even better days are ahead still."
+                                sText = "Reports are glowing about " & .GetFirstName & " " & .GetLastName & ". Reporters say he's exceeding expectations and they feel even better days are ahead still."
                             ElseIf iBoon = 5 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has surprised some recently by his strong play and investors are hopeful he will continue to exceed production estimates."
+                                sText = .GetFirstName & " " & .GetLastName & " has surprised some recently by his strong play and investors are hopeful he will continue to exceed production estimates."
                             End If
 
                         Else
                             'predicting a fall off
                             If iBoon = 1 Then
-                                iText = "Reporters seem concerned that " & .GetFirstName & " " & .GetLastName & " run of good production could be coming to an end soon. It's not time to jump off the bandwagon just yet though."
+                                sText = "Reporters seem concerned that " & .GetFirstName & " " & .GetLastName & " run of good production could be coming to an end soon. It's not time to jump off the bandwagon just yet though."
                             ElseIf iBoon = 2 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has been a pleasant surprise recently but experts seem to think that his recent levels of play will not keep up much longer."
+                                sText = .GetFirstName & " " & .GetLastName & " has been a pleasant surprise recently but experts seem to think that his recent levels of play will not keep up much longer."
                             ElseIf iBoon = 3 Then
-                                iText = "The big question lately is how much longer can " & .GetFirstName & " " & .GetLastName & " keep it up? He's been exceeding expectations as of late but some are starting to get worried it won't last much longer."
+                                sText = "The big question lately is how much longer can " & .GetFirstName & " " & .GetLastName & " keep it up? He's been exceeding expectations as of late but some are starting to get worried it won't last much longer."
                             ElseIf iBoon = 4 Then
-                                iText = "While some investors have been basking in the production of " & .GetFirstName & " " & .GetLastName & " recently others are not sold. There seems to be a concern that he won't be able to continue this level of production much longer."
+                                sText = "While some investors have been basking in the production of " & .GetFirstName & " " & .GetLastName & " recently others are not sold. There seems to be a concern that he won't be able to continue this level of production much longer."
                             ElseIf iBoon = 5 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has surprised some recently by his strong play but reporters are warning investors to be careful. They seem to be worried about a potential sudden crash back to reality for him."
+                                sText = .GetFirstName & " " & .GetLastName & " has surprised some recently by his strong play but reporters are warning investors to be careful. They seem to be worried about a potential sudden crash back to reality for him."
                             End If
 
                         End If
@@ -220,28 +220,28 @@ Module modNewsGen
                         ' gets the opposite kind of story.
                         If .Streak < -2 Then
                             If iBoon = 1 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has really struggled as of late and the bad news is that experts don't feel he's going to turn it around anytime soon."
+                                sText = .GetFirstName & " " & .GetLastName & " has really struggled as of late and the bad news is that experts don't feel he's going to turn it around anytime soon."
                             ElseIf iBoon = 2 Then
-                                iText = "The struggles continue for " & .GetFirstName & " " & .GetLastName & " as people grow frustrated that he's not producing up to his potential."
+                                sText = "The struggles continue for " & .GetFirstName & " " & .GetLastName & " as people grow frustrated that he's not producing up to his potential."
                             ElseIf iBoon = 3 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has had a rough go of things recently and doesn't seem to be any closer to ending his lackluster play."
+                                sText = .GetFirstName & " " & .GetLastName & " has had a rough go of things recently and doesn't seem to be any closer to ending his lackluster play."
                             ElseIf iBoon = 4 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has definitely not been living up to his ability lately and reporters seem to see no light at the end of the tunnel."
+                                sText = .GetFirstName & " " & .GetLastName & " has definitely not been living up to his ability lately and reporters seem to see no light at the end of the tunnel."
                             ElseIf iBoon = 5 Then
-                                iText = "Investors continue to grow weary of " & .GetFirstName & " " & .GetLastName & ". His production levels have not been up to par and they don't seem to be improving in the near future either."
+                                sText = "Investors continue to grow weary of " & .GetFirstName & " " & .GetLastName & ". His production levels have not been up to par and they don't seem to be improving in the near future either."
                             End If
 
                         Else
                             If iBoon = 1 Then
-                                iText = "Despite the recent struggles of " & .GetFirstName & " " & .GetLastName & " team sources remain confident he will snap out of it any day now."
+                                sText = "Despite the recent struggles of " & .GetFirstName & " " & .GetLastName & " team sources remain confident he will snap out of it any day now."
                             ElseIf iBoon = 2 Then
-                                iText = .GetFirstName & " " & .GetLastName & " is remaining positive and is certain that his production will increase to where it should be very soon."
+                                sText = .GetFirstName & " " & .GetLastName & " is remaining positive and is certain that his production will increase to where it should be very soon."
                             ElseIf iBoon = 3 Then
-                                iText = "Investors remain hopeful that " & .GetFirstName & " " & .GetLastName & " will right the ship shortly and begin returning the production levels they have come to expect from him."
+                                sText = "Investors remain hopeful that " & .GetFirstName & " " & .GetLastName & " will right the ship shortly and begin returning the production levels they have come to expect from him."
                             ElseIf iBoon = 4 Then
-                                iText = "While " & .GetFirstName & " " & .GetLastName & " has not been living up to his ability lately reporters have mentioned he is looking better and should be able to work his way out of this funk shortly."
+                                sText = "While " & .GetFirstName & " " & .GetLastName & " has not been living up to his ability lately reporters have mentioned he is looking better and should be able to work his way out of this funk shortly."
                             ElseIf iBoon = 5 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has been a bit of a disappointment recently but all signs point to him breaking out sooner rather than later."
+                                sText = .GetFirstName & " " & .GetLastName & " has been a bit of a disappointment recently but all signs point to him breaking out sooner rather than later."
                             End If
 
                         End If
@@ -249,28 +249,28 @@ Module modNewsGen
                     ElseIf .Streak > 0 Then
                         If .Streak > 2 Then
                             If iBoon = 1 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has been on a very nice run lately and by all reports is showing no sign of slowing down."
+                                sText = .GetFirstName & " " & .GetLastName & " has been on a very nice run lately and by all reports is showing no sign of slowing down."
                             ElseIf iBoon = 2 Then
-                                iText = .GetFirstName & " " & .GetLastName & " remains one of the recommended favorites. He's playing well and should do so for the forseeable future."
+                                sText = .GetFirstName & " " & .GetLastName & " remains one of the recommended favorites. He's playing well and should do so for the forseeable future."
                             ElseIf iBoon = 3 Then
-                                iText = "Investors have been pleased with " & .GetFirstName & " " & .GetLastName & "'s production and the experts feel he's going to be able to keep this up for quite some time."
+                                sText = "Investors have been pleased with " & .GetFirstName & " " & .GetLastName & "'s production and the experts feel he's going to be able to keep this up for quite some time."
                             ElseIf iBoon = 4 Then
-                                iText = "Reports are glowing about " & .GetFirstName & " " & .GetLastName & ". Reporters say he's exceeding expectations and they feel even better days are ahead still."
+                                sText = "Reports are glowing about " & .GetFirstName & " " & .GetLastName & ". Reporters say he's exceeding expectations and they feel even better days are ahead still."
                             ElseIf iBoon = 5 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has surprised some recently by his strong play and investors are hopeful he will continue to exceed production estimates."
+                                sText = .GetFirstName & " " & .GetLastName & " has surprised some recently by his strong play and investors are hopeful he will continue to exceed production estimates."
                             End If
 
                         Else
                             If iBoon = 1 Then
-                                iText = "Reporters seem concerned that " & .GetFirstName & " " & .GetLastName & " run of good production could be coming to an end soon. It's not time to jump off the bandwagon just yet though."
+                                sText = "Reporters seem concerned that " & .GetFirstName & " " & .GetLastName & " run of good production could be coming to an end soon. It's not time to jump off the bandwagon just yet though."
                             ElseIf iBoon = 2 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has been a pleasant surprise recently but experts seem to think that his recent levels of play will not keep up much longer."
+                                sText = .GetFirstName & " " & .GetLastName & " has been a pleasant surprise recently but experts seem to think that his recent levels of play will not keep up much longer."
                             ElseIf iBoon = 3 Then
-                                iText = "The big question lately is how much longer can " & .GetFirstName & " " & .GetLastName & " keep it up? He's been exceeding expectations as of late but some are starting to get worried it won't last much longer."
+                                sText = "The big question lately is how much longer can " & .GetFirstName & " " & .GetLastName & " keep it up? He's been exceeding expectations as of late but some are starting to get worried it won't last much longer."
                             ElseIf iBoon = 4 Then
-                                iText = "While some investors have been basking in the production of " & .GetFirstName & " " & .GetLastName & " recently others are not sold. There seems to be a concern that he won't be able to continue this level of production much longer."
+                                sText = "While some investors have been basking in the production of " & .GetFirstName & " " & .GetLastName & " recently others are not sold. There seems to be a concern that he won't be able to continue this level of production much longer."
                             ElseIf iBoon = 5 Then
-                                iText = .GetFirstName & " " & .GetLastName & " has surprised some recently by his strong play but reporters are warning investors to be careful. They seem to be worried about a potential sudden crash back to reality for him."
+                                sText = .GetFirstName & " " & .GetLastName & " has surprised some recently by his strong play but reporters are warning investors to be careful. They seem to be worried about a potential sudden crash back to reality for him."
                             End If
 
                         End If
@@ -298,7 +298,7 @@ Module modNewsGen
             ' TeamList.Item(.TeamID) needs a real team, which the TeamID = 0 exit at the top
             ' guarantees.
             RS.Fields("Title").Value = .GetFirstName & " " & .GetLastName & " - " & TeamList.Item(.TeamID).GetCityName & " " & TeamList.Item(.TeamID).GetTeamName
-            RS.Fields("Story").Value = iText
+            RS.Fields("Story").Value = sText
             RS.Fields("RefID").Value = .StockID
             RS.Fields("MainTeam").Value = .TeamID
             ' StoryValue stays 1 when no user is loaded or the user holds none of this stock.
