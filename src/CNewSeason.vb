@@ -331,7 +331,7 @@ Public Class CNewSeason
                 StockList.Item(i).SharesOutstanding -= 1000
             End If
         Next i
-        'CREATE NEWS ItemS
+        'CREATE NEWS ITEMS
         NewReports()
         frmMenuBottom.LoadTickerStocks()
         frmTradeWindow.LoadStocks()

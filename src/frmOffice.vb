@@ -203,7 +203,7 @@ Public Class frmOffice
 
         lngWinningPoints = GetWinningPoints()
 
-        ' Header label displays the information of the player who's turn it is (PlayerLoaded )
+        ' Header label displays the information of the player who's turn it is (UserLoaded)
         If UserLoaded > 0 Then
             ' When UserLoaded is 0 or less, the header and portfolio keep their previous contents.
             With PlayerList.Item(UserLoaded)

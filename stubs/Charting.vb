@@ -12,7 +12,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
     Public Enum ChartColorPalette
         None = 0
-        Fire = 7
+        Fire = 10
     End Enum
 
     Public Class LabelStyle
