@@ -1,4 +1,4 @@
-' Jobs 8 and 9: advancing a turn, the new season, and the screens that show the league's figures.
+' Advancing a turn, the new season, and the screens that show the league's figures.
 Public Class AdvanceTests
 
     Private Shared Function Count(ByVal file As String, ByVal sql As String) As Integer

@@ -1,4 +1,4 @@
-' Job 3: a new game through frmCreate, up to the login.
+' A new game through frmCreate, up to the login.
 
 Public Class CreateTests
 

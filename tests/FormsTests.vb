@@ -1,4 +1,4 @@
-' Jobs 9, 10 and 12: the ticker's numbered labels, the notepad, the end of game and the demo limit.
+' The ticker's numbered labels, the notepad, the end of game and the demo limit.
 Public Class FormsTests
 
     ' Runs body on the UI thread in a one-manager league ("tester") of twelve trading stocks, "P A"

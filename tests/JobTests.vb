@@ -1,4 +1,4 @@
-' Jobs 4 to 7, 10 (sound) and 11: load and log in, the office, email, trade, save and exit, sound.
+' Load and log in, the office, email, trade, save and exit, sound.
 Public Class JobTests
 
     ' Answers the next file dialog with the file, as a player types its name and clicks OK.

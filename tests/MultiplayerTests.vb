@@ -1,9 +1,9 @@
 Imports System.Net.Sockets
 
-' Job 13 and the settling of orders in job 8: a multiplayer league named MELBERO, as the shared
-' download expects, with the managers ann and bob. The FTP server is the stand-in the README
-' starts: Debian's pyftpdlib on port 21 of this machine, which the hosts entry names
-' gamefiles.example, serving a temporary folder with GameFiles/ and GameFiles/Players/.
+' The league files over FTP and the settling of orders in a turn: a multiplayer league named
+' MELBERO, as the shared download expects, with the managers ann and bob. The FTP server is the
+' stand-in the README starts: Debian's pyftpdlib on port 21 of this machine, which the hosts entry
+' names gamefiles.example, serving a temporary folder with GameFiles/ and GameFiles/Players/.
 Public Class MultiplayerTests
     Implements IDisposable
 

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' The rules under the jobs: share price and star bands, score by position, the binary save, dates.
+' The game's rules: share price and star bands, score by position, the binary save, dates.
 Public Class RulesTests
     ' A stat line whose value, (line x 82) ^ 0.75 / 21 as GetStarRating and GetAV take it, is
     ' exactly v: stepped one double at a time from the inverse, so the band edges are hit exactly.

@@ -1,4 +1,4 @@
-' Job 1 and 2: the program's start, through the licence check, to the main menu in demo mode.
+' The program's start, through the licence check, to the main menu in demo mode.
 Public Class StartTests
     <Fact>
     Public Sub StartRefusesTheLicenceAndOpensTheDemo()
